@@ -1,0 +1,4 @@
+Partial Class frmCyvibex
+    Inherits System.Windows.Forms.Form
+
+End Class
