@@ -1,10 +1,5 @@
 Partial Module Module1
 
-    Public ChkType As Object, Length As Single, Rad, OD As Object, ID, Weight, dia, Cyl1Wt, Hole1Wt As Single, Weightt, Table As String, DimFactor As Object, DinClass, ActivitySpecLong As String,
-        TabbQty, TabbCount, Sensor1, Sensor2, WeightFactor As Object, TempString, WeightSign, ListUnitsSign As String,
-        Units, Inchsign, DataFolder2, DataFolder1, DataBaseName2, DataBaseName1 As String, LineQtyDbase1 As Object, Face, Sch, SubTab As String,
-        ActiveDba(,,), A, S As String, MinMainSize As Object
-
     Sub Grtj1()
         SubTab = "Grtj1a"
         TabbCount = 1

@@ -2,7 +2,7 @@
 ''' Members of a module are shared, so ClearBtn1 can be called from any form or module in the
 ''' project without creating an instance.
 ''' </summary>
-Module Module1
+Partial Module Module1
 
     ''' <summary>
     ''' Resets every location button, Btn1_1 to Btn1_44, to empty, hidden, unchecked and enabled.

@@ -2,7 +2,7 @@
 ''' Members of a module are shared and can be called unqualified from anywhere in the project. Every
 ''' routine here changes form controls, so call them only on the thread that created those controls.
 ''' </summary>
-Module Module1
+Partial Module Module1
 
     ''' <summary>
     ''' This leaves every button in group 3, Btn3_1 through Btn3_44, with an empty caption, hidden,

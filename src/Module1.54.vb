@@ -21,6 +21,7 @@ Partial Module Module1
     ''' changes what later blocks save.
     ''' </summary>
     Sub AddDefaultSettings()
+        Dim a As Integer
 
 
         '++++++++++++++++++++++++++++++++++++++++++++++

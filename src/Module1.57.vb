@@ -3,7 +3,7 @@
 ''' and then calls helpers that read them, so a field set after its reader runs takes no effect
 ''' until the next call.
 ''' </summary>
-Module Module1
+Partial Module Module1
     Public ChkType As Object
     Public ValveClass As String
     Public Weight As Single
@@ -22,11 +22,6 @@ Module Module1
     Public DataBaseName1 As String
     Public LineQtyDbase1 As Object
     Public SubTab As String
-    ''' <summary>
-    ''' Read here as ActiveDba(1, row, column), with the row chosen by MainSize and column 2
-    ''' (Sensor1) used to test whether that size exists.
-    ''' </summary>
-    Public ActiveDba(,,) As String
     Public A As String
     Public MainSize As Integer
     Public Title As String

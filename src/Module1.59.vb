@@ -2,32 +2,18 @@
 ''' Every field here is global. Each WbolN routine overwrites these before loading, so whichever
 ''' type ran last decides the table names, units and limits in force.
 ''' </summary>
-Module Module1
-    Public ChkType ' Determines what prices will be produced depending on the combination of fields selected on main form
+Partial Module Module1
     Public Rating As String 'Used to save the rating in the database selection
     Public HigherLimit As Integer
     Public LowerLimit As Integer
     Public SmallSize As Integer
-    Public TabbQty, TabbCount
-    Public Sensor1, Sensor2, Sensor3, WeightFactor
-    Public WeightSign As String
-    Public Units As String
-    Public Inchsign As String
+    Public Sensor2, Sensor3
     Public DataFolder3 As String
     Public DataFolder2 As String
-    Public DataFolder1 As String
     Public DataBaseName3 As String
     Public DataBaseName2 As String
-    Public DataBaseName1 As String
     Public ASMEClass As String
-    Public LineQtyDbase2, LineQtyDbase1, MinMainSize
-    Public SubTab As String
-    Public RatingEnabled() As Boolean
-    Public ScheduleEnabled() As Boolean
-    Public ASMEClassEnabled() As Boolean
-    Public ActiveDba(,,) As String
-    Public A As String
-    Public MainSize As Integer
+    Public LineQtyDbase2
 #Region "WELDOLET HEADER PP"
     ''' <summary>
     ''' Sets up the first weldolet type. It names its two tables, loads them and fits MainSize to

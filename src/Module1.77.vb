@@ -2,8 +2,6 @@ Partial Module Module1
 
     Public DesignPressureForCalc As Object
     Public PressureConverter As Object
-    Public Ptem_Temp As Object()
-    Public Ptem_Press As Object()
 
 #Region "Subs Dims"
     Public Sub Ptem1()

@@ -1,14 +1,4 @@
 Partial Module Module1
-    Public TablistIndex As Integer
-    Public LocalPathActive As Boolean
-    Public AppName As String
-    Public VersionNumber As String
-
-    Public A As String
-    Public c
-
-    Public AnyPath As String
-
     Public Sub LoadTabListIndex()
 
         If LocalPathActive = True Then
@@ -53,6 +43,16 @@ Partial Module Module1
 
 End Module
 Namespace My
+
+    <Global.Microsoft.VisualBasic.HideModuleNameAttribute()> _
+    Friend Module MySettingsProperty
+
+        Friend ReadOnly Property Settings() As Global.TelvaRel.My.MySettings
+            Get
+                Return Global.TelvaRel.My.MySettings.Default
+            End Get
+        End Property
+    End Module
 
     <Global.System.CodeDom.Compiler.GeneratedCodeAttribute("Microsoft.VisualStudio.Editors.SettingsDesigner.SettingsSingleFileGenerator", "12.0.0.0"), _
      Global.System.ComponentModel.EditorBrowsableAttribute(Global.System.ComponentModel.EditorBrowsableState.Advanced)> _

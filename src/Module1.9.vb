@@ -558,4 +558,10 @@ Partial Module Module1
             Pipe1()
         End If
     End Sub
+
+    Public Sub GetTitle()
+    End Sub
+
+    Public Sub AddChecks()
+    End Sub
 End Module

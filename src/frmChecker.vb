@@ -1,0 +1,3 @@
+Public Class frmChecker
+
+End Class

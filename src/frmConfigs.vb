@@ -1,0 +1,3 @@
+Public Class frmConfigs
+
+End Class

@@ -1,0 +1,3 @@
+Public Class frmDataInput_Fxly
+
+End Class

@@ -1,0 +1,3 @@
+Public Class frmDataInput_Pwal
+
+End Class

@@ -1,0 +1,3 @@
+Public Class frmNetLicPath
+
+End Class

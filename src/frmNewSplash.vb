@@ -1,0 +1,3 @@
+Public Class frmNewSplash
+
+End Class

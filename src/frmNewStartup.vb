@@ -1,0 +1,3 @@
+Public Class frmNewStartup
+
+End Class

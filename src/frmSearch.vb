@@ -1,0 +1,3 @@
+Public Class frmSearch
+
+End Class

@@ -1,0 +1,3 @@
+Public Class frmYesNo
+
+End Class
