@@ -300,7 +300,13 @@ Partial Module Module1
 
 
     Public Sub CheckTrialExpiered()
-
+        ' The trial runs while CheckTrialPeriod counts 30 days or fewer since the install date.
+        CheckTrialPeriod()
+        If DaysInstalled > 30 Then
+            MsgBox("The 30 day trial period has expired. Please register " & AppName & " to continue.")
+        Else
+            frmCyvibex.Show()
+        End If
     End Sub
 
 End Module

@@ -1175,7 +1175,7 @@ Partial Module Module1
             ActiveTab = "Flbx" & Trim(Str(a))
             SaveSettings()
         Next a
-        ActiveTab = "flbx1"
+        ActiveTab = "Flbx1"
         SaveActiveSubSector()
         '++++++++++++++++++++++++++++++++++++++++++++++
 
