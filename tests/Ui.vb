@@ -1,0 +1,93 @@
+Imports System.Threading
+
+''' <summary>
+''' Runs the program's windows on one thread with its own message loop, as the program does, and
+''' answers every message box it raises, keeping the text in Messages.
+''' </summary>
+Friend Module Ui
+
+    Public ReadOnly Messages As New List(Of String)
+
+    ''' <summary>The program's default form instances, which live on the program's thread.</summary>
+    Public ReadOnly Property Forms As TelvaRel.My.MyProject.MyForms
+        Get
+            Return TelvaRel.My.MyProject.Forms
+        End Get
+    End Property
+    Private host As Form
+    Private answerer As Windows.Forms.Timer
+
+    Private Sub EnsureThread()
+        If host IsNot Nothing Then Return
+        Dim ready As New ManualResetEvent(False)
+        Dim t As New Thread(Sub()
+                                host = New Form With {.ShowInTaskbar = False}
+                                Dim h = host.Handle
+                                answerer = New Windows.Forms.Timer With {.Interval = 100}
+                                AddHandler answerer.Tick, AddressOf AnswerMessageBoxes
+                                answerer.Start()
+                                ready.Set()
+                                Application.Run()
+                            End Sub)
+        t.IsBackground = True
+        t.SetApartmentState(ApartmentState.STA)
+        t.Start()
+        ready.WaitOne()
+    End Sub
+
+    Private Sub AnswerMessageBoxes(sender As Object, e As EventArgs)
+        For Each f In Application.OpenForms.Cast(Of Form).ToList()
+            If f.GetType().Name = "MessageBoxForm" AndAlso f.Visible Then
+                Messages.Add(CStr(f.GetType().GetField("msgbox_text", Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Instance).GetValue(f)))
+                f.DialogResult = DialogResult.OK
+            End If
+        Next
+    End Sub
+
+    ''' <summary>Runs the action on the program's thread and waits for it, events included.</summary>
+    Public Sub Run(action As Action)
+        EnsureThread()
+        host.Invoke(action)
+        host.Invoke(New Action(AddressOf Application.DoEvents))
+    End Sub
+
+    Public Function [Get](Of T)(f As Func(Of T)) As T
+        Dim result As T
+        Run(Sub() result = f())
+        Return result
+    End Function
+
+    Public ReadOnly Property UserFolder As String
+        Get
+            Return IO.Path.Combine(My.Computer.FileSystem.SpecialDirectories.MyDocuments, "Cyvibex-Pro 12.1")
+        End Get
+    End Property
+
+    Public Function Shown(name As String) As Boolean
+        Return [Get](Function() Application.OpenForms.Cast(Of Form).Any(Function(f) f.Name = name AndAlso f.Visible))
+    End Function
+
+    ''' <summary>
+    ''' A start of a new user: the program's windows closed, its user folder and install date gone
+    ''' (or the install date set that many days back), then the splash window that begins every start.
+    ''' </summary>
+    Public Sub FreshStart(Optional installedDaysAgo As Integer = -1)
+        Run(Sub()
+                For Each f In Application.OpenForms.Cast(Of Form).ToList()
+                    If f IsNot host Then f.Dispose()
+                Next
+                If IO.Directory.Exists(UserFolder) Then IO.Directory.Delete(UserFolder, True)
+                If GetSetting("Pdp121", "Settings", "Size") <> "" Then DeleteSetting("Pdp121")
+                If installedDaysAgo >= 0 Then SaveSetting("Pdp121", "Settings", "Size", CStr(Today.AddDays(-installedDaysAgo)))
+            End Sub)
+        Messages.Clear()
+        Run(Sub() Forms.frmNewSplash.Show())
+    End Sub
+
+    ''' <summary>A fresh start and Continue trial: the main window on its first sheet.</summary>
+    Public Sub StartTrial()
+        FreshStart()
+        Run(Sub() Forms.frmNewStartup.Button1.PerformClick())
+    End Sub
+
+End Module
