@@ -220,7 +220,14 @@ Partial Module Module1
 
     End Sub
     Sub ErrorMessageNuts()
-
+        ClearHeaderText()
+        WhiteBlock()
+        frmCyvibex.Label1.Visible = True
+        frmCyvibex.Label2.Visible = True
+        frmCyvibex.Label3.Visible = True
+        frmCyvibex.Label1.Text = ActivityTitle
+        frmCyvibex.Label2.Text = "Not manufactured with the selected parameters"
+        frmCyvibex.Label3.Text = "Try another size"
     End Sub
     Sub Srra1()
 
