@@ -559,9 +559,59 @@ Partial Module Module1
         End If
     End Sub
 
+    ''' <summary>
+    ''' The search table holds one row per tab: key, title, three search words and the standard
+    ''' the sheet follows. The sub-sector's rows, in tab order, fill the Tab picker. The tab
+    ''' routine that follows names the buttons it uses, so the others go back to their own names,
+    ''' which DesigBtns hides.
+    ''' </summary>
     Public Sub GetTitle()
+        If SearchFileQty = 0 Then LoadSearchFile()
+        TitleArrayQty = 0
+        For I As Integer = 1 To SearchFileQty
+            If SearchRef(I, 1) = ActiveTab Then
+                Title = SearchRef(I, 2)
+                ActivityTitle = SearchRef(I, 2)
+                ActivitySpecLong = SearchRef(I, 6)
+            End If
+            If Mid(SearchRef(I, 1), 1, 4) = Mid(ActiveTab, 1, 4) Then
+                TitleArrayQty = TitleArrayQty + 1
+                TabArray(TitleArrayQty) = SearchRef(I, 1)
+                TitleArray(TitleArrayQty) = SearchRef(I, 2)
+            End If
+        Next I
+        For I As Integer = 1 To 26
+            frmCyvibex.Combo1.DropDownItems(I - 1).Visible = (I <= TitleArrayQty)
+            If I <= TitleArrayQty Then frmCyvibex.Combo1.DropDownItems(I - 1).Text = TitleArray(I)
+        Next I
+        frmCyvibex.Combo1.Text = Title
+        frmCyvibex.Btn1.ToolTipText = "Btn1"
+        frmCyvibex.Btn2.ToolTipText = "Btn2"
+        frmCyvibex.Btn3.ToolTipText = "Btn3"
+        frmCyvibex.Btn4.ToolTipText = "Btn4"
+        frmCyvibex.Btn5.ToolTipText = "Btn5"
+        frmCyvibex.Btn6.ToolTipText = "Btn6"
     End Sub
 
+    ''' <summary>
+    ''' Checks the current tab in the Tab picker and the current sub-sector's menu item.
+    ''' </summary>
     Public Sub AddChecks()
+        For I As Integer = 1 To 26
+            CType(frmCyvibex.Combo1.DropDownItems(I - 1), ToolStripMenuItem).Checked = (I <= TitleArrayQty AndAlso TabArray(I) = ActiveTab)
+        Next I
+        Dim Sectors() As String = Split("Flan Flaa Flap Orif Fl6b Flbx Flre Flco Fldi Flhb Flbs Ftbw Ftsc Ftsw Gflt Gspr Grtj " &
+            "Vlfl Vlbw Vlsc Vlsw Blnu Pipe Piwt Wbol Wbpi Nuts Srra Srrb Srrc Srrd Srre Comp Gpas Span Fxly Pwal Ptem Psiz")
+        With frmCyvibex
+            Dim MenuItems() As ToolStripMenuItem = {.FlangeTab1, .FlangeTab2, .FlangeTab3, .FlangeTab4, .FlangeTab5, .FlangeTab6,
+                .FlangeTab7, .FlangeTab8, .FlangeTab9, .FlangeTab10, .FlangeTab11, .FittingTab1, .FittingTab2, .FittingTab3,
+                .GasketTab1, .GasketTab2, .GasketTab3, .ValveTab1, .ValveTab2, .ValveTab3, .ValveTab4, .mnuLineBlanks,
+                .PipeTab1, .PipeTab2, .WeldedBranchTab1, .WeldedBranchTab2, .mnuNuts, .StrainersTab1, .StrainersTab2,
+                .StrainersTab3, .StrainersTab4, .StrainersTab5, .mnuASMEComposite, .mnuSpacing, .mnuSafeSpans,
+                .mnuPipeFlexibility, .mnuWallThicknesCalculator, .mnuFlangeSafePressure, .mnuPipeSize}
+            For I As Integer = 0 To UBound(Sectors)
+                MenuItems(I).Checked = (Sectors(I) = Mid(ActiveTab, 1, 4))
+            Next I
+        End With
     End Sub
 End Module

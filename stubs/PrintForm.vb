@@ -25,6 +25,10 @@ Namespace Global.Microsoft.VisualBasic.PowerPacks.Printing
         Public Sub Print()
             Dim image As New Bitmap(Form.ClientSize.Width, Form.ClientSize.Height)
             Form.DrawToBitmap(image, New Rectangle(0, 0, image.Width, image.Height))
+            ' Mono draws a control without its children, so the visible ones follow, bottom first.
+            For Each child As Control In Form.Controls.Cast(Of Control).Reverse()
+                If child.Visible Then child.DrawToBitmap(image, child.Bounds)
+            Next
             Dim doc As New PrintDocument
             doc.DocumentName = DocumentName
             If PrinterSettings IsNot Nothing Then doc.PrinterSettings = PrinterSettings

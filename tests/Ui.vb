@@ -68,20 +68,34 @@ Friend Module Ui
     End Function
 
     ''' <summary>
-    ''' A start of a new user: the program's windows closed, its user folder and install date gone
-    ''' (or the install date set that many days back), then the splash window that begins every start.
+    ''' A new start of the program, as a new process makes it: its windows closed, the StartUp
+    ''' flag unset, then the splash window that begins every start. The user's files stay.
+    ''' </summary>
+    Public Sub Restart()
+        Run(AddressOf CloseAll)
+        Messages.Clear()
+        StartUp = Nothing
+        Run(Sub() Forms.frmNewSplash.Show())
+    End Sub
+
+    Private Sub CloseAll()
+        For Each f In Application.OpenForms.Cast(Of Form).ToList()
+            If f IsNot host Then f.Dispose()
+        Next
+    End Sub
+
+    ''' <summary>
+    ''' A start of a new user: the user folder and install date gone (or the install date set that
+    ''' many days back) before the start.
     ''' </summary>
     Public Sub FreshStart(Optional installedDaysAgo As Integer = -1)
         Run(Sub()
-                For Each f In Application.OpenForms.Cast(Of Form).ToList()
-                    If f IsNot host Then f.Dispose()
-                Next
+                CloseAll()
                 If IO.Directory.Exists(UserFolder) Then IO.Directory.Delete(UserFolder, True)
                 If GetSetting("Pdp121", "Settings", "Size") <> "" Then DeleteSetting("Pdp121")
                 If installedDaysAgo >= 0 Then SaveSetting("Pdp121", "Settings", "Size", CStr(Today.AddDays(-installedDaysAgo)))
             End Sub)
-        Messages.Clear()
-        Run(Sub() Forms.frmNewSplash.Show())
+        Restart()
     End Sub
 
     ''' <summary>A fresh start and Continue trial: the main window on its first sheet.</summary>
