@@ -307,6 +307,7 @@ Partial Module Module1
         End If
         frmCyvibex.Btn1.ToolTipText = "Size"
         frmCyvibex.Btn2.ToolTipText = "Rating"
+        DesigBtns()
         ChkType = "U_R_Z"
         frmCyvibex.Btn2_4.Enabled = False
         RatingEnabled(4) = False
