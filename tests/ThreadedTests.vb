@@ -1,0 +1,113 @@
+Imports TelvaRel.Module1
+
+''' <summary>The Fittings menu's Threaded and Socketwelded sheets (jobs J7 and J23).</summary>
+<Collection("Program")>
+Public Class ThreadedSocketweldTests
+
+    Private Shared Function Label(n As Integer) As String
+        Return [Get](Function() Forms.frmCyvibex.Controls("Label" & n).Text)
+    End Function
+
+    Private Shared Function Setting(tab As String, line As Integer) As String
+        Return IO.File.ReadAllLines(IO.Path.Combine(UserFolder, tab & ".set"))(line - 1)
+    End Function
+
+    ''' <summary>
+    ''' StartTrial in a process whose main window has already loaded once: StartUp is still "No"
+    ''' there, so the new window's first resize would redraw the sheet before the window exists.
+    ''' </summary>
+    Private Shared Sub Start()
+        Run(Sub() StartUp = "")
+        StartTrial()
+    End Sub
+
+    Private Shared Sub ToImperial()
+        Run(Sub()
+                Units = "Imperial" : SaveConfigs() : LoadConfigs()
+                Clicker()
+            End Sub)
+    End Sub
+
+    <Fact>
+    Public Sub ThreadedShowsTheElbowAndARatingOrUnitsChoiceSwitchesTheTable()
+        Start()
+        Run(Sub() Forms.frmCyvibex.FittingTab2.PerformClick())
+        Assert.Equal("Ftsc1", ActiveTab)
+        Assert.Equal("2+1/2"" NB " & Title & " 3000#", Label(1))
+        Assert.Equal("Weight =  2.71 kg", Label(2))
+
+        ' Rating 6000# (Btn2 item 3): another table, saved in the tab's settings
+        Run(Sub() Forms.frmCyvibex.Btn2_3.PerformClick())
+        Assert.Equal("Ftsc1_Threaded_90deg_Elbow_6000_Millimetres", DataBaseName1)
+        Assert.Equal("2+1/2"" NB " & Title & " 6000#", Label(1))
+        Assert.Equal("Weight =  4.68 kg", Label(2))
+        Assert.Equal("6000#", Setting("Ftsc1", 7))
+
+        ToImperial()
+        Assert.Equal("Ftsc1_Threaded_90deg_Elbow_6000_Inches", DataBaseName1)
+        Assert.Equal("Weight =  10.32 lb", Label(2))
+    End Sub
+
+    <Fact>
+    Public Sub SocketweldedShowsTheElbowAndARatingChoiceSwitchesTheTable()
+        Start()
+        Run(Sub() Forms.frmCyvibex.FittingTab3.PerformClick())
+        Assert.Equal("Ftsw1", ActiveTab)
+        Assert.Equal("2+1/2"" NB " & Title & " 3000#", Label(1))
+        Assert.Equal("Weight =  2.03 kg", Label(2))
+
+        ' 6000# is made up to 2": the sheet moves to the last size of that table and keeps it
+        Run(Sub() Forms.frmCyvibex.Btn2_3.PerformClick())
+        Assert.Equal("Ftsw1_Socketwelded_90_Deg_Elbow_6000_Millimetres", DataBaseName1)
+        Assert.Equal("2"" NB " & Title & " 6000#", Label(1))
+        Assert.Equal("Weight =  2.23 kg", Label(2))
+        Assert.Equal({"6000#", "10"}, {Setting("Ftsw1", 7), Setting("Ftsw1", 2)})
+    End Sub
+
+    <Fact>
+    Public Sub SmallSizeSheetsNameTheSmallSizeFromTheCaptionRow()
+        Start()
+        Run(Sub() Forms.frmCyvibex.FittingTab3.PerformClick())
+        Run(Sub()
+                ActiveTab = "Ftsw10" : SaveActiveTab() : Clicker()
+            End Sub)
+        Assert.Equal("2+1/2"" x 2"" NB " & Title & " 3000#", Label(1))
+        ' Small size item 4 of 3/4 .. 2 is 1-1/2, shown as a decimal by the sheet
+        Run(Sub() Forms.frmCyvibex.Btn2_4.PerformClick())
+        Assert.Equal("2+1/2"" x 1.5"" NB " & Title & " 3000#", Label(1))
+        Assert.Equal("9", Setting("Ftsw10", 6))
+
+        ToImperial()
+        Assert.Equal("Ftsw1030", DataBaseName1)
+        Assert.Equal("Weight =  1.12 lb", Label(2))
+    End Sub
+
+    <Fact>
+    Public Sub SizesAndRatingsNotMadeShowTheSheetsMessage()
+        Start()
+        Run(Sub() Forms.frmCyvibex.FittingTab2.PerformClick())
+        Run(Sub() Forms.frmCyvibex.Btn1_11.PerformClick())      ' 3-1/2"
+        Assert.Equal("Not manufactured with the selected parameters", Label(2))
+        Assert.Equal("Try another size or rating", Label(3))
+
+        Run(Sub() Forms.frmCyvibex.FittingTab3.PerformClick())
+        Run(Sub() Forms.frmCyvibex.Btn2_4.PerformClick())       ' 9000#
+        Assert.Equal("2"" NB " & Title & " 9000#", Label(1))
+        Run(Sub() Forms.frmCyvibex.Btn1_1.PerformClick())       ' 1/8" is not made at 9000#
+        Assert.Equal("Not manufactured with the selected parameters", Label(2))
+    End Sub
+
+    <Fact>
+    Public Sub The45DegreeElbowLaysOutItsOwnButtons()
+        Start()
+        Run(Sub() Forms.frmCyvibex.FittingTab2.PerformClick())
+        Run(Sub() Forms.frmCyvibex.Btn2_1.PerformClick())       ' elbow at 2000#
+        Run(Sub() Forms.frmCyvibex.Btn1_3.PerformClick())       ' 1/2"
+        Run(Sub()
+                ActiveTab = "Ftsc4" : SaveActiveTab() : Clicker()
+            End Sub)
+        Assert.Equal("2+1/2"" NB " & Title & " 3000#", Label(1))
+        Assert.Equal({"2+1/2""", "3000#"}, [Get](Function() {Forms.frmCyvibex.Btn1.Text, Forms.frmCyvibex.Btn2.Text}))
+        Assert.False([Get](Function() Forms.frmCyvibex.Btn2_4.Enabled))
+    End Sub
+End Class
