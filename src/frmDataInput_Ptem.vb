@@ -1,3 +1,21 @@
 Public Class frmDataInput_Ptem
 
+    Private Sub frmDataInput_Load(ByVal sender As Object, ByVal e As System.EventArgs) Handles MyBase.Load
+
+        ' Centres this form on frmCyvibex and shows the design temperature.
+        Me.Top = frmCyvibex.Top + (frmCyvibex.Height / 2) - (Me.Height / 2)
+        Me.Left = frmCyvibex.Left + (frmCyvibex.Width / 2) - (Me.Width / 2)
+        Label1.Text = "Design Temperature " & Chr(176) & TempSign
+        TextBox1.Text = Math.Round(DesTemp)
+        Me.Text = Label1.Text
+
+    End Sub
+
+    Private Sub Button1_Click(sender As System.Object, e As System.EventArgs) Handles Button1.Click
+        ' The validator keeps this form open with its message, or stores, redraws and closes it.
+        InputFigure = TextBox1.Text
+        If IsNumeric(InputFigure) Then InputFigure = CDbl(InputFigure)
+        PtemValidateDesignTemperature()
+    End Sub
+
 End Class
