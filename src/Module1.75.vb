@@ -282,7 +282,7 @@ FoundIt:
 		Else
 			MsgBox("Please enter a valid numerical value")
 			If Units = "Imperial" Then
-				frmDataInput_Psiz.TextBox1.Text = System.Math.Round(Flowrate)
+				frmDataInput_Psiz.TextBox1.Text = System.Math.Round(Val(Flowrate))
 				frmDataInput_Psiz.TextBox1.Refresh()
 				Exit Sub
 			ElseIf Units = "Metric" Then
@@ -297,7 +297,7 @@ FoundIt:
 		' InputFigure is checked here, not InputText, so it must already hold the entered value.
 		If InputFigure < 1 And Units = "Imperial" Then
 			MsgBox("Minimum Flow Rate for Calculation is 1 gmp")
-			frmDataInput_Psiz.TextBox1.Text = System.Math.Round(Flowrate)
+			frmDataInput_Psiz.TextBox1.Text = System.Math.Round(Val(Flowrate))
 			frmDataInput_Psiz.TextBox1.Refresh()
 		ElseIf InputFigure < 1 And Units = "Metric" Then
 			MsgBox("Minimum Flow Rate for Calculation is 1 l/s")
@@ -307,7 +307,7 @@ FoundIt:
 			frmDataInput_Psiz.TextBox1.Refresh()
 		ElseIf InputFigure > 45000 And Units = "Imperial" Then
 			MsgBox("Maximum Flow Rate for Calculation is 45000 gmp")
-			frmDataInput_Psiz.TextBox1.Text = System.Math.Round(Flowrate)
+			frmDataInput_Psiz.TextBox1.Text = System.Math.Round(Val(Flowrate))
 			frmDataInput_Psiz.TextBox1.Refresh()
 		ElseIf InputFigure > 2800 And Units = "Metric" Then
 			MsgBox("Maximum Flow Rate for Calculation is 2800 l/s")
