@@ -472,7 +472,7 @@ Partial Module Module1
             MsgBox("Minimum Corrosion Allowance for Calculation is 0 Inches")
 
 
-            frmDataInput_Pwal.TextBox1.Text = Math.Round(CorrosionAllowance)
+            frmDataInput_Pwal.TextBox1.Text = Math.Round(Val(CorrosionAllowance))
             frmDataInput_Pwal.TextBox1.Refresh()
 
             Exit Sub
@@ -495,7 +495,7 @@ Partial Module Module1
             MsgBox("Maximum Corrosion Allowance for Calculation is 0.375 Inches")
 
 
-            frmDataInput_Pwal.TextBox1.Text = Math.Round(CorrosionAllowance)
+            frmDataInput_Pwal.TextBox1.Text = Math.Round(Val(CorrosionAllowance))
             frmDataInput_Pwal.TextBox1.Refresh()
 
 
