@@ -116,6 +116,24 @@ Public Class CalculatorTests
     End Sub
 
     <Fact>
+    Public Sub WallThicknessRejectsCorrosionAllowanceOutOfRangeInInches()
+        StartTrial()
+        Run(Sub()
+                Units = "Imperial"
+                SaveConfigs()
+                LoadConfigs()
+            End Sub)
+        Open("Pwal1")
+        Dim pwal As Func(Of Form) = Function() Forms.frmDataInput_Pwal
+        Run(Sub() Forms.frmCyvibex.Btn5.PerformClick())
+        Assert.Equal("0.06", Box(pwal))
+        Type(pwal, "0.5")
+        Assert.Contains("Maximum Corrosion Allowance for Calculation is 0.375 Inches", Messages)
+        Assert.True(Shown("frmDataInput_Pwal"))
+        Assert.Equal(0.06, Val(CorrosionAllowance))
+    End Sub
+
+    <Fact>
     Public Sub FlangeSafePressureTakesTypedTemperature()
         StartTrial()
         Open("Ptem1")
