@@ -87,12 +87,14 @@ Public Class WindowTests
             End Sub)
         Assert.Equal(width, [Get](Function() Forms.frmCyvibex.Width))
         Assert.True([Get](Function() Forms.frmCyvibex.MenuStrip1.Visible))
+        Dim page = ""
         For wait = 1 To 100
-            If IO.Directory.Exists(pdfs) AndAlso IO.Directory.GetFiles(pdfs).Length > before Then Exit For
             Threading.Thread.Sleep(200)
+            If Not IO.Directory.Exists(pdfs) OrElse IO.Directory.GetFiles(pdfs).Length = before Then Continue For
+            page = IO.File.ReadAllText(IO.Directory.GetFiles(pdfs).OrderBy(Function(p) IO.File.GetLastWriteTime(p)).Last(), Text.Encoding.ASCII)
+            If page.Contains("%%EOF") Then Exit For
         Next
-        Dim pages = IO.Directory.GetFiles(pdfs).OrderBy(Function(p) IO.File.GetLastWriteTime(p)).ToList()
-        Assert.Equal(before + 1, pages.Count)
-        Assert.Contains("/Width " & (650 - border), IO.File.ReadAllText(pages.Last(), Text.Encoding.ASCII))
+        Assert.Equal(before + 1, IO.Directory.GetFiles(pdfs).Length)
+        Assert.Contains("/Width " & (650 - border), page)
     End Sub
 End Class
