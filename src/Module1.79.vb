@@ -43,7 +43,7 @@ Partial Module Module1
     Sub DesigClassFaceSchRatingEtc()
         ValveClassMenuItem(1) = "800#"
         ValveClassMenuItem(2) = "1500#"
-        ValveClassMenuItemQty = 7
+        ValveClassMenuItemQty = 2
         ASMEClassMenuItem(1) = "150#"
         ASMEClassMenuItem(2) = "300#"
         ASMEClassMenuItem(3) = "400#"
