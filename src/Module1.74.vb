@@ -275,9 +275,9 @@ Partial Module Module1
         ' 0.000000145 kg/mm³ is 145 kg/m³.
         InsulationDensity = 0.000000145    'kG/mm3
         OD1 = Val(ActiveDba(1, MainSize, 3))
-        ' InsThkIndex must be a valid index into InsThkMenuItem; a non-numeric entry reads as 0
-        ' thick and adds no insulation weight.
-        OD2 = Val(ActiveDba(1, MainSize, 3)) + (Val(InsThkMenuItem(InsThkIndex)) * 2)
+        ' InsThkIndex must be a valid index into InsThkForCalc, which holds the thickness in mm
+        ' in both unit systems (1" is 25).
+        OD2 = Val(ActiveDba(1, MainSize, 3)) + (InsThkForCalc(InsThkIndex) * 2)
         ' Annulus area in mm² between pipe OD and insulation OD; times 1000 mm gives volume per
         ' metre. OD 60.3 with 50 thick gives about 17326 mm² and 2.51 kg/m.
         Area = ((3.1416 * OD2 ^ 2) / 4) - ((3.1416 * OD1 ^ 2) / 4)
