@@ -68,6 +68,7 @@ Public Class PipeBranchTests
     Public Sub PipeByWallThicknessOffersTheWallsOfTheChosenBore()
         StartTrial()
         Run(Sub() Forms.frmCyvibex.PipeTab2.PerformClick())
+        Assert.False(Shown("frmYesNo"))
         Assert.Equal("Piwt1", ActiveTab)
         Assert.Equal({"2""", "3""", "4""", "6""", "8"""}, Offered(Function() Forms.frmCyvibex.Btn1))
         Assert.Equal({"3.4", "7.11", "10.97", "18.26", "21.95"}, Offered(Function() Forms.frmCyvibex.Btn2))
@@ -89,7 +90,12 @@ Public Class PipeBranchTests
     <Fact>
     Public Sub OletGivesItsWeightAndCentreToFace()
         StartTrial()
-        Run(Sub() Forms.frmCyvibex.WeldedBranchTab1.PerformClick())
+        Assert.True([Get](Function() Forms.frmCyvibex.WeldedBranchTab1.Available AndAlso Forms.frmCyvibex.WeldedBranchTab2.Available AndAlso Forms.frmCyvibex.mnuSafeSpans.Available))
+        Run(Sub()
+                Forms.frmCyvibex.mnuWeldedBranches.PerformClick()
+                Forms.frmCyvibex.WeldedBranchTab1.PerformClick()
+            End Sub)
+        Assert.False(Shown("frmYesNo"))
         Assert.Equal("Wbol1", ActiveTab)
         Assert.Equal("6"" x 3/4"" NB " & Title & " Sch-STD", Label(1))
         ' WolSTD 3/4" row: height 22, weight 0.16; centre to face = 168.3 / 2 + 22
