@@ -7,17 +7,6 @@ Imports TelvaRel.Module1
 ''' </summary>
 <Collection("Program")>
 Public Class PipeBranchTests
-    Implements IDisposable
-
-    ' Each start in this process makes the main window anew; StartUp is put back as a new process
-    ' has it, or the window's size handler redraws the sheet while the window is being made.
-    Public Sub New()
-        Run(Sub() StartUp = Nothing)
-    End Sub
-
-    Public Sub Dispose() Implements IDisposable.Dispose
-        Run(Sub() StartUp = Nothing)
-    End Sub
 
     Private Shared Function Label(n As Integer) As String
         Return [Get](Function() Forms.frmCyvibex.Controls.Find("Label" & n, True)(0).Text)
@@ -53,12 +42,12 @@ Public Class PipeBranchTests
         StartTrial()
         Run(Sub() Forms.frmCyvibex.PipeTab1.PerformClick())
         Assert.Equal("Pipe1", ActiveTab)
-        Assert.Equal("6"" NB  Sch-STD " & Title, Label(1))
+        Assert.Equal("6"" NB  Sch-STD Pipe by Schedule", Label(1))
         ' PipeSTD row 16: (168.3 - 7.11) x 7.11 x 0.02466 = 28.26 kg/m
         Assert.Equal("Wt =  28.26 kg/m", Label(2))
         Run(Sub() Forms.frmCyvibex.Btn2_12.PerformClick())
         Assert.Equal("XS", Saved("Pipe1", 5))
-        Assert.Equal("6"" NB  Sch-XS " & Title, Label(1))
+        Assert.Equal("6"" NB  Sch-XS Pipe by Schedule", Label(1))
         ' PipeXS row 16: (168.3 - 10.97) x 10.97 x 0.02466 = 42.56 kg/m; bore 168.3 - 2 x 10.97
         Assert.Equal("Wt =  42.56 kg/m", Label(2))
         Assert.Contains(146.36, Printed())
@@ -97,14 +86,14 @@ Public Class PipeBranchTests
             End Sub)
         Assert.False(Shown("frmYesNo"))
         Assert.Equal("Wbol1", ActiveTab)
-        Assert.Equal("6"" x 3/4"" NB " & Title & " Sch-STD", Label(1))
+        Assert.Equal("6"" x 3/4"" NB Weldolet Sch-STD", Label(1))
         ' WolSTD 3/4" row: height 22, weight 0.16; centre to face = 168.3 / 2 + 22
         Assert.Equal("Weight = 0.16kg", Label(2))
         Assert.Equal(106.15, Cell(10))
         Run(Sub() Forms.frmCyvibex.Btn2_6.PerformClick())
         Assert.Equal("10", Saved("Wbol1", 6))
         ' WolSTD 2" row: height 38, weight 0.8
-        Assert.Equal("6"" x 2"" NB " & Title & " Sch-STD", Label(1))
+        Assert.Equal("6"" x 2"" NB Weldolet Sch-STD", Label(1))
         Assert.Equal("Weight = 0.8kg", Label(2))
         Assert.Contains(122.15, Printed())
     End Sub
@@ -114,14 +103,14 @@ Public Class PipeBranchTests
         StartTrial()
         Run(Sub() Forms.frmCyvibex.WeldedBranchTab2.PerformClick())
         Assert.Equal("Wbpi1", ActiveTab)
-        Assert.Equal("6"" x 3/4"" NB " & Title & " Sch - STD", Label(1))
+        Assert.Equal("6"" x 3/4"" NB Buttweld Pipet Sch - STD", Label(1))
         ' Wbpi1_STD 3/4" row: height 61, weight 0.18; centre to end = 168.3 / 2 + 61
         Assert.Equal("Weight = 0.18kg", Label(2))
         Assert.Contains(145.15, Printed())
         Run(Sub() Forms.frmCyvibex.Btn3_17.PerformClick())
         Assert.Equal("160", Saved("Wbpi1", 5))
         ' Wbpi1_160 3/4" row: weight 0.3
-        Assert.Equal("6"" x 3/4"" NB " & Title & " Sch - 160", Label(1))
+        Assert.Equal("6"" x 3/4"" NB Buttweld Pipet Sch - 160", Label(1))
         Assert.Equal("Weight = 0.3kg", Label(2))
     End Sub
 
@@ -136,6 +125,7 @@ Public Class PipeBranchTests
         StartTrial()
         Run(Sub() Forms.frmCyvibex.mnuSafeSpans.PerformClick())
         Assert.Equal("Span1", ActiveTab)
+        Assert.Equal("6"" NB  Sch-STD Pipe Safe Span", Label(1))
         Assert.Contains(7863.0, Printed())
         Assert.Equal("This span in limited by Stress", Label(3))
         Run(Sub() Forms.frmCyvibex.Btn1_8.PerformClick())
@@ -165,10 +155,10 @@ Public Class PipeBranchTests
         Assert.Equal("1/2""", branches.First())
         Assert.Equal("6""", branches.Last())
         Run(Sub() Forms.frmCyvibex.Btn2_12.PerformClick())
-        Assert.Equal("24"" x 6"" NB " & Title & " Sch-STD", Label(1))
+        Assert.Equal("24"" x 6"" NB Weldolet Sch-STD", Label(1))
         Run(Sub() Forms.frmCyvibex.Btn1_3.PerformClick())
         Assert.Equal({"1/2""", "3/4""", "1"""}, Offered(Function() Forms.frmCyvibex.Btn2))
-        Assert.Equal("1"" x 1"" NB " & Title & " Sch-STD", Label(1))
+        Assert.Equal("1"" x 1"" NB Weldolet Sch-STD", Label(1))
         Assert.Equal(7, SmallSize)
     End Sub
 End Class
