@@ -22,6 +22,17 @@ Public Class GasketValveBlankNutStrainerTests
         Return CStr(Math.Round(Val(Table(name, row, col)) * factor, 2))
     End Function
 
+    ''' <summary>The table-1 figures the drawing prints (its DXF colour-5 value entities).</summary>
+    Private Shared Function Printed() As List(Of Double)
+        Return [Get](Function()
+                         Dim cells As New List(Of Double)
+                         For i = 1 To CInt(lc) - 1
+                             If lineMem(i, 6) = "1" Then cells.Add(Val(ActiveDba(1, MainSize, CInt(Math.Abs(Val(lineMem(i, 4)) - Val(lineMem(i, 2)))))))
+                         Next
+                         Return cells
+                     End Function)
+    End Function
+
     Private Shared Sub Click(item As Func(Of ToolStripItem))
         Run(Sub() item().PerformClick())
     End Sub
@@ -67,10 +78,12 @@ Public Class GasketValveBlankNutStrainerTests
         Assert.Equal("6"" NB Flanged Gate Valve 300# RF", Label(1))
         Assert.Equal("Valve Weight = " & Wt("Vlfl/Vlv1300", 16, 11) & "kg", Label(2))
         Assert.Equal("Vlfl1b", CurrentDxf)          ' RF from 5" (row 15) up at 300#
+        Assert.Contains(Val(Table("Vlfl/Vlv1300", 16, 3)), Printed())
 
         Click(Function() Forms.frmCyvibex.Btn3_2)
         Assert.Equal("6"" NB Flanged Gate Valve 300# RTJ", Label(1))
         Assert.Equal("Vlfl1c", CurrentDxf)
+        Assert.Contains(Val(Table("Vlfl/Vlv1300", 16, 4)), Printed())
         Assert.Equal("RTJ", Setting("Vlfl1", 4))
 
         ' 150# RTJ at 2" (item 8 from row 3) is not made
@@ -106,6 +119,7 @@ Public Class GasketValveBlankNutStrainerTests
         Click(Function() Forms.frmCyvibex.Btn3_2)
         Assert.Equal("Weight = " & Wt("Blnu/Blnu1a_2_300_Millimetres", 16, 12) & "kg", Label(2))
         Assert.Equal("Blnu1a", CurrentDxf)
+        Assert.Contains(Val(Table("Blnu/Blnu1a_2_300_Millimetres", 16, 3)), Printed())
 
         Run(Sub()
                 Units = "Imperial" : SaveConfigs() : LoadConfigs()
@@ -113,7 +127,7 @@ Public Class GasketValveBlankNutStrainerTests
             End Sub)
         Assert.Equal("Blnu1a_2_300_Inches", DataBaseName1)
         Assert.Equal("Weight = " & Wt("Blnu/Blnu1a_2_300_Inches", 16, 12, 2.20462) & "lb", Label(2))
-        Assert.Equal(Table("Blnu/Blnu1a_2_300_Inches", 16, 3), [Get](Function() ActiveDba(1, 16, 3)))
+        Assert.Contains(Val(Table("Blnu/Blnu1a_2_300_Inches", 16, 3)), Printed())
     End Sub
 
     <Fact>
@@ -124,6 +138,7 @@ Public Class GasketValveBlankNutStrainerTests
         ' the table holds kg per 100 nuts
         Assert.Equal("Weight = " & Wt("Nuts/Nuts1", 16, 9, 0.01) & "kg", Label(2))
         Assert.Equal("Nuts1", CurrentDxf)
+        Assert.Contains(Val(Table("Nuts/Nuts1", 16, 3)), Printed())
 
         ' M33 (item 9 from row 3) is not made: the screen says so instead of keeping the M48 figures
         Click(Function() Forms.frmCyvibex.Btn1_9)
