@@ -15,23 +15,8 @@ Friend Module ShippedTables
     End Function
 End Module
 
-''' <summary>
-''' Each test starts the main window as a new process would: its resize handler redraws only once Load has
-''' set StartUp = "No", so a window made again in this process must find StartUp unset (before and after).
-''' </summary>
-Public MustInherit Class NewProcessStart
-    Implements IDisposable
-    Protected Sub New()
-        StartUp = Nothing
-    End Sub
-    Public Sub Dispose() Implements IDisposable.Dispose
-        StartUp = Nothing
-    End Sub
-End Class
-
 <Collection("Program")>
 Public Class ButtweldTests
-    Inherits NewProcessStart
 
     <Fact>
     Public Sub MenuButtweldedShowsTheElbowAndAnotherScheduleSwitchesTheTable()
@@ -39,12 +24,12 @@ Public Class ButtweldTests
         Run(Sub() Forms.frmCyvibex.FittingTab1.PerformClick())
         Assert.Equal("Ftbw1", ActiveTab)
         Assert.Equal("45ElbowSTD", DataBaseName1)
-        Assert.Equal("6"" NB " & Title & "  Sch-STD", Label(1))
+        Assert.Equal("6"" NB 45 Degree Long Radius Elbow  Sch-STD", Label(1))
         Assert.Equal("Weight =  " & Cell("Ftbw/45ElbowSTD.csv", 16, 6) & " kg", Label(2))
 
         Run(Sub() Forms.frmCyvibex.Btn2_9.PerformClick())   ' Schedule 40
         Assert.Equal("45Elbow40", DataBaseName1)
-        Assert.Equal("6"" NB " & Title & "  Sch-40", Label(1))
+        Assert.Equal("6"" NB 45 Degree Long Radius Elbow  Sch-40", Label(1))
         Assert.Equal("Weight =  " & Cell("Ftbw/45Elbow40.csv", 16, 6) & " kg", Label(2))
         Assert.Equal("40", IO.File.ReadAllLines(IO.Path.Combine(UserFolder, "Ftbw1.set"))(4))
     End Sub
@@ -52,9 +37,9 @@ Public Class ButtweldTests
     <Fact>
     Public Sub ReducingTeeOffersTheOutletsFromItsZeroMarkerUpToOneBelowTheRun()
         StartTrial()
-        Run(Sub()
-                ActiveTab = "Ftbw7" : SaveActiveTab() : Clicker()
-            End Sub)
+        Run(Sub() Forms.frmCyvibex.FittingTab1.PerformClick())
+        Run(Sub() Forms.frmCyvibex.Combo1_Tab7.PerformClick())
+        Assert.Equal("Ftbw7", ActiveTab)
         ' 6" run (row 16): outlets are the columns after the last "0" (col k+2 = outlet row k)
         Dim first = Enumerable.Range(4, 35).First(Function(i) Cell("Ftbw/ReducingTeeSTD.csv", 16, i - 1) = "0" AndAlso Cell("Ftbw/ReducingTeeSTD.csv", 16, i) <> "0") - 2
         Assert.Equal(11, first)
@@ -62,24 +47,24 @@ Public Class ButtweldTests
         Assert.Equal(15, HigherLimit)
         Dim offered = [Get](Function() Forms.frmCyvibex.Btn2.DropDownItems.Cast(Of ToolStripItem).Where(Function(x) x.Available).Select(Function(x) x.Text).ToArray())
         Assert.Equal({"2+1/2""", "3""", "3+1/2""", "4""", "5"""}, offered)
-        Assert.Equal("6"" x 4"" NB " & Title & "  Sch-STD", Label(1))
+        Assert.Equal("6"" x 4"" NB Reducing Tee  Sch-STD", Label(1))
 
-        Run(Sub() Forms.frmCyvibex.Btn2_1.PerformClick())
-        Assert.Equal(11, SmallSize)
-        Assert.Equal("Weight =  " & Cell("Ftbw/ReducingTeeSTD.csv", 16, 11 + 41) & " kg", Label(2))
-
-        ' A 3" run (row 12) takes outlets 1-1/4" .. 2-1/2": the stored 2-1/2" outlet is kept, a 4" one is cut
+        ' A 3" run (row 12) offers outlets 1-1/4" .. 2-1/2": the stored 4" outlet is cut to 2-1/2"
         Run(Sub() Forms.frmCyvibex.Btn1_8.PerformClick())
         Assert.Equal(12, MainSize)
         Assert.Equal(8, LowerLimit)
         Assert.Equal(11, HigherLimit)
-        Assert.Equal("3"" x 2+1/2"" NB " & Title & "  Sch-STD", Label(1))
+        Assert.Equal(11, SmallSize)
+        Assert.Equal("3"" x 2+1/2"" NB Reducing Tee  Sch-STD", Label(1))
+
+        Run(Sub() Forms.frmCyvibex.Btn2_1.PerformClick())   ' the first outlet offered, 1-1/4"
+        Assert.Equal(8, SmallSize)
+        Assert.Equal("Weight =  " & Cell("Ftbw/ReducingTeeSTD.csv", 12, 8 + 41) & " kg", Label(2))
     End Sub
 End Class
 
 <Collection("Program")>
 Public Class CompositeSpacingTests
-    Inherits NewProcessStart
 
     <Fact>
     Public Sub CompositeAddsFlangeElbowAndTeeFromTheirTables()
@@ -88,7 +73,7 @@ Public Class CompositeSpacingTests
         Assert.Equal("Comp1", ActiveTab)
         ' 6" run, 150# RF; the stored 3/4" branch is below the tee's smallest outlet, 2-1/2" (row 11)
         Assert.Equal(11, SmallSize)
-        Assert.Equal("6"" x 2+1/2"" 150# RF " & Title, Label(1))
+        Assert.Equal("6"" x 2+1/2"" 150# RF Flange Elbow and Tee Composite", Label(1))
         ' flange face to elbow axis = flange length through hub + elbow centre to end
         Assert.Equal(Num("Flom/Flg150.csv", 16, 4) + Num("Flom/90ElbowSTD.csv", 16, 5), Val(ActiveDba(1, 16, 15)))
         ' run axis to branch flange face = tee outlet M for 2-1/2" + the 2-1/2" flange length
@@ -100,13 +85,13 @@ Public Class CompositeSpacingTests
         StartTrial()
         Run(Sub() Forms.frmCyvibex.mnuSpacing.PerformClick())
         Assert.Equal("Gpas1", ActiveTab)
+        Assert.Equal("Bare Pipe Spacing", Title)
         Assert.Equal("Pipe Spacing for : 6"" / 3/4"" Pipes", Label(1))
         Assert.Equal(Num("Pipe/PipeSTD.csv", 16, 3) / 2 + 25 + Num("Pipe/PipeSTD.csv", 6, 3) / 2, CDbl(ActiveDba(1, 16, 24)), 3)
 
         ' flanged pipes: the larger of (flange 1 beside pipe 2) and (flange 2 beside pipe 1)
-        Run(Sub()
-                ActiveTab = "Gpas3" : SaveActiveTab() : Clicker()
-            End Sub)
+        Run(Sub() Forms.frmCyvibex.Combo1_Tab3.PerformClick())
+        Assert.Equal("Gpas3", ActiveTab)
         Dim a = Num("Flom/Flg150.csv", 16, 3) / 2 + 25 + Num("Pipe/PipeSTD.csv", 6, 3) / 2
         Dim b = Num("Flom/Flg150.csv", 6, 3) / 2 + 25 + Num("Pipe/PipeSTD.csv", 16, 3) / 2
         Assert.Equal(Math.Max(a, b), CDbl(ActiveDba(1, 16, 26)), 3)
