@@ -27,14 +27,20 @@ Public Class MaintenanceTests
         For Each f In shipped.Keys
             IO.File.Delete(f)
         Next
-        Run(Sub()
-                LocalPathActive = True
-                Forms.frmCyvibex.ToolStripComboBox6.SelectedItem = "Save Default Tabs"
-                LocalPathActive = False
-            End Sub)
-        Assert.Equal(210, shipped.Count)
-        For Each f In shipped
-            Assert.Equal(f.Value, IO.File.ReadAllText(f.Key))
-        Next
+        Try
+            Run(Sub()
+                    LocalPathActive = True
+                    Forms.frmCyvibex.ToolStripComboBox6.SelectedItem = "Save Default Tabs"
+                    LocalPathActive = False
+                End Sub)
+            Assert.Equal(210, shipped.Count)
+            For Each f In shipped
+                Assert.Equal(f.Value, IO.File.ReadAllText(f.Key))
+            Next
+        Finally
+            For Each f In shipped
+                IO.File.WriteAllText(f.Key, f.Value)
+            Next
+        End Try
     End Sub
 End Class
