@@ -62,6 +62,7 @@ Public Class FlangeTests
         Pick(Function() Forms.frmCyvibex.Btn2_4)           ' 600#
         Assert.Equal("Flg600", DataBaseName1)
         Assert.Equal("6"" NB " & Title & " 600# RF Sch-STD", Label(1))
+        Assert.Equal("600#", IO.File.ReadAllLines(IO.Path.Combine(UserFolder, "Flan1.set"))(2))
         Pick(Function() Forms.frmCyvibex.Btn3_2)           ' RTJ: the ring-joint drawing
         Assert.Equal("Flan1a", CurrentDxf)
         Assert.Equal("RTJ Ring No : R45", Label(4))
