@@ -87,7 +87,7 @@ Public Class FlangeTests
         Assert.EndsWith(" x 5.25"" Long", Label(6))
         Assert.EndsWith(" lb", Label(2))
         ' the reducing sheet reads the same file under the spelling Flg_Imperial_
-        Run(Sub() Forms.frmCyvibex.FlangeTab7.PerformClick())
+        Pick(Function() Forms.frmCyvibex.FlangeTab7)
         Assert.Equal("Flg_Imperial_300", DataBaseName1)
         Assert.Equal("1+1/4"" x 1/4"" NB Threaded Reducing Flange 300# RF", Label(1))
     End Sub
