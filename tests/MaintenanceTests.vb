@@ -23,7 +23,7 @@ Public Class MaintenanceTests
     <Fact>
     Public Sub SaveDefaultTabsWritesTheTabSettingsThatShip()
         StartTrial()
-        Dim shipped = IO.Directory.GetFiles("Database", "*.set", IO.SearchOption.AllDirectories).Where(Function(f) Not f.Contains("Gensets")).ToDictionary(Function(f) f, Function(f) IO.File.ReadAllText(f))
+        Dim shipped = IO.Directory.GetFiles("Database", "*.set", IO.SearchOption.AllDirectories).Where(Function(f) Not f.Contains("Gensets")).ToDictionary(Function(f) f, Function(f) IO.File.ReadAllBytes(f))
         For Each f In shipped.Keys
             IO.File.Delete(f)
         Next
@@ -35,11 +35,11 @@ Public Class MaintenanceTests
                 End Sub)
             Assert.Equal(210, shipped.Count)
             For Each f In shipped
-                Assert.Equal(f.Value, IO.File.ReadAllText(f.Key))
+                Assert.Equal(f.Value, IO.File.ReadAllBytes(f.Key))
             Next
         Finally
             For Each f In shipped
-                IO.File.WriteAllText(f.Key, f.Value)
+                IO.File.WriteAllBytes(f.Key, f.Value)
             Next
         End Try
     End Sub
