@@ -1,20 +1,6 @@
 Imports TelvaRel.Module1
 
-''' <summary>Reads one cell of a shipped table, the way the program numbers them (row and column from 1).</summary>
-Friend Module ShippedTables
-    Public Function Cell(file As String, row As Integer, col As Integer) As String
-        Return IO.File.ReadAllLines(IO.Path.Combine(AppContext.BaseDirectory, "Database", file))(row - 1).Split(","c)(col - 1)
-    End Function
-
-    Public Function Num(file As String, row As Integer, col As Integer) As Double
-        Return Double.Parse(Cell(file, row, col), Globalization.CultureInfo.InvariantCulture)
-    End Function
-
-    Public Function Label(n As Integer) As String
-        Return [Get](Function() Forms.frmCyvibex.Controls("Label" & n).Text)
-    End Function
-End Module
-
+''' <summary>Menu > Fittings > Buttwelded, and the ASME Composite and Spacing entries.</summary>
 <Collection("Program")>
 Public Class ButtweldTests
 

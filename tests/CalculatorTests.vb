@@ -7,20 +7,6 @@ Imports TelvaRel.Module1
 ''' </summary>
 <Collection("Program")>
 Public Class CalculatorTests
-    Implements IDisposable
-
-    ''' <summary>
-    ''' StartUp as a new process has it, before and after each test: a main window made while it
-    ''' reads "No" redraws from its own sizing before its Load, so a second StartTrial in one
-    ''' process would fail.
-    ''' </summary>
-    Public Sub New()
-        Run(Sub() StartUp = Nothing)
-    End Sub
-
-    Public Sub Dispose() Implements IDisposable.Dispose
-        Run(Sub() StartUp = Nothing)
-    End Sub
 
     ''' <summary>Reaches a tab the way the history and the tab picker do (Pwal1, Ptem1, Psiz1 have no visible menu).</summary>
     Private Shared Sub Open(tab As String)
@@ -47,10 +33,6 @@ Public Class CalculatorTests
         Return [Get](Function() CStr(ActiveDba(1, MainSize, col)))
     End Function
 
-    Private Shared Function SavedLine(tab As String, n As Integer) As String
-        Return IO.File.ReadAllLines(IO.Path.Combine(UserFolder, tab & ".set"))(n - 1)
-    End Function
-
     <Fact>
     Public Sub PipeFlexibilityTakesTypedDistanceAndTemperature()
         StartTrial()
@@ -66,7 +48,7 @@ Public Class CalculatorTests
         ' growth 0.012 * 90 * 10000 / 1000 / 2 = 5.4
         Assert.False(Shown("frmDataInput_Fxly"))
         Assert.Equal(10000, Length)
-        Assert.Equal("10000", SavedLine("Fxly2", 21))
+        Assert.Equal("10000", Saved("Fxly2", 21))
         Assert.Equal(2021.62, Math.Round(Val(Cell(16)), 2))
         Assert.Equal(5.4, Math.Round(Val(Cell(17)), 3))
         Assert.Equal("Fxly2", [Get](Function() CurrentDxf))
@@ -93,7 +75,7 @@ Public Class CalculatorTests
         ' 1450.38 * 10.748 / (2 * 18900) = 0.4124 + 0.06 in = 0.4724 / (1 - 0.125) = 0.5399 in = 13.71 mm
         Assert.False(Shown("frmDataInput_Pwal"))
         Assert.Equal(260, DesTemp)
-        Assert.Equal("260", SavedLine("Pwal1", 20))
+        Assert.Equal("260", Saved("Pwal1", 20))
         Assert.Equal("13.71", Cell(10))
         Assert.Equal("Pwal1", [Get](Function() CurrentDxf))
     End Sub

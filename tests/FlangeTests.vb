@@ -23,23 +23,6 @@ Public Class FlangeTests
         Run(Sub() item().PerformClick())
     End Sub
 
-    Private Shared Function Label(n As Integer) As String
-        Return [Get](Function() Forms.frmCyvibex.Controls.Find("Label" & n, True)(0).Text)
-    End Function
-
-    ''' <summary>The table cells the drawing prints: its value and text entities (DXF colours 5, 2, 6).</summary>
-    Private Shared Function Printed() As List(Of String)
-        Return [Get](Function()
-                         Dim cells As New List(Of String)
-                         For i = 1 To CInt(lc) - 1
-                             Dim col = CInt(Math.Abs(Val(lineMem(i, 4)) - Val(lineMem(i, 2))))
-                             If lineMem(i, 6) = "1" Or lineMem(i, 6) = "6" Then cells.Add(ActiveDba(1, MainSize, col))
-                             If lineMem(i, 6) = "99" Then cells.Add(ActiveDba(2, MainSize, col))
-                         Next
-                         Return cells
-                     End Function)
-    End Function
-
     <Fact>
     Public Sub AsmeB165ShowsTheWeldNeckSheetAndEachChoiceReadsItsTable()
         Open(Function() Forms.frmCyvibex.FlangeTab1)

@@ -8,38 +8,14 @@ Imports TelvaRel.Module1
 <Collection("Program")>
 Public Class GasketValveBlankNutStrainerTests
 
-    Private Shared Function Label(n As Integer) As String
-        Return [Get](Function() Forms.frmCyvibex.Controls("Label" & n).Text)
-    End Function
-
-    ''' <summary>Cell (row, col) of Database\name.csv.</summary>
-    Private Shared Function Table(name As String, row As Integer, col As Integer) As String
-        Return IO.File.ReadAllLines("Database/" & name & ".csv")(row - 1).Split(","c)(col - 1)
-    End Function
-
     ''' <summary>A weight cell as the sheets show it: times the factor, to 2 places.</summary>
     Private Shared Function Wt(name As String, row As Integer, col As Integer, Optional factor As Double = 1) As String
-        Return CStr(Math.Round(Val(Table(name, row, col)) * factor, 2))
-    End Function
-
-    ''' <summary>The table-1 figures the drawing prints (its DXF colour-5 value entities).</summary>
-    Private Shared Function Printed() As List(Of Double)
-        Return [Get](Function()
-                         Dim cells As New List(Of Double)
-                         For i = 1 To CInt(lc) - 1
-                             If lineMem(i, 6) = "1" Then cells.Add(Val(ActiveDba(1, MainSize, CInt(Math.Abs(Val(lineMem(i, 4)) - Val(lineMem(i, 2)))))))
-                         Next
-                         Return cells
-                     End Function)
+        Return CStr(Math.Round(Val(Cell(name & ".csv", row, col)) * factor, 2))
     End Function
 
     Private Shared Sub Click(item As Func(Of ToolStripItem))
         Run(Sub() item().PerformClick())
     End Sub
-
-    Private Shared Function Setting(tab As String, line As Integer) As String
-        Return IO.File.ReadAllLines(IO.Path.Combine(UserFolder, tab & ".set"))(line - 1)
-    End Function
 
     Private Const NotMade = "Not manufactured with the selected parameters"
 
@@ -51,14 +27,14 @@ Public Class GasketValveBlankNutStrainerTests
         Assert.Equal("6"" NB Flat Ring Gasket B16.5 300# RF", Label(1))
         ' row 16 = 6"; 300# is class index 2: weight in column 13 + 2, outside diameter in 6 + 2
         Assert.Equal("Weight =  " & Wt("Gflt/Gflt1", 16, 15) & " kg", Label(2))
-        Assert.Equal(Table("Gflt/Gflt1", 16, 8), [Get](Function() ActiveDba(1, 16, 12)))
+        Assert.Equal(Cell("Gflt/Gflt1.csv", 16, 8), [Get](Function() ActiveDba(1, 16, 12)))
         Assert.Equal("Gflt1", CurrentDxf)
 
         Click(Function() Forms.frmCyvibex.Btn2_1)
         Assert.Equal("6"" NB Flat Ring Gasket B16.5 150# RF", Label(1))
         Assert.Equal("Weight =  " & Wt("Gflt/Gflt1", 16, 14) & " kg", Label(2))
-        Assert.Equal(Table("Gflt/Gflt1", 16, 7), [Get](Function() ActiveDba(1, 16, 12)))
-        Assert.Equal("150#", Setting("Gflt1", 3))
+        Assert.Equal(Cell("Gflt/Gflt1.csv", 16, 7), [Get](Function() ActiveDba(1, 16, 12)))
+        Assert.Equal("150#", Saved("Gflt1", 3))
 
         Click(Function() Forms.frmCyvibex.GasketTab2)
         Assert.Equal("6"" NB Spiral Wound Gasket B16.5 300# RF", Label(1))
@@ -66,7 +42,7 @@ Public Class GasketValveBlankNutStrainerTests
         Assert.Equal("Gspr1", CurrentDxf)
 
         Click(Function() Forms.frmCyvibex.GasketTab3)
-        Assert.Equal("RTJ soft iron ring type " & Table("Grtj/Grtj1", 16, 1), Label(1))
+        Assert.Equal("RTJ soft iron ring type " & Cell("Grtj/Grtj1.csv", 16, 1), Label(1))
         Assert.Equal("Weight =  " & Wt("Grtj/Grtj1", 16, 9) & " kg", Label(2))
         Assert.Equal("Grtj1", CurrentDxf)
     End Sub
@@ -78,13 +54,13 @@ Public Class GasketValveBlankNutStrainerTests
         Assert.Equal("6"" NB Flanged Gate Valve 300# RF", Label(1))
         Assert.Equal("Valve Weight = " & Wt("Vlfl/Vlv1300", 16, 11) & "kg", Label(2))
         Assert.Equal("Vlfl1b", CurrentDxf)          ' RF from 5" (row 15) up at 300#
-        Assert.Contains(Val(Table("Vlfl/Vlv1300", 16, 3)), Printed())
+        Assert.Contains(Val(Cell("Vlfl/Vlv1300.csv", 16, 3)), PrintedNumbers())
 
         Click(Function() Forms.frmCyvibex.Btn3_2)
         Assert.Equal("6"" NB Flanged Gate Valve 300# RTJ", Label(1))
         Assert.Equal("Vlfl1c", CurrentDxf)
-        Assert.Contains(Val(Table("Vlfl/Vlv1300", 16, 4)), Printed())
-        Assert.Equal("RTJ", Setting("Vlfl1", 4))
+        Assert.Contains(Val(Cell("Vlfl/Vlv1300.csv", 16, 4)), PrintedNumbers())
+        Assert.Equal("RTJ", Saved("Vlfl1", 4))
 
         ' 150# RTJ at 2" (item 8 from row 3) is not made
         Click(Function() Forms.frmCyvibex.Btn2_1)
@@ -119,7 +95,7 @@ Public Class GasketValveBlankNutStrainerTests
         Click(Function() Forms.frmCyvibex.Btn3_2)
         Assert.Equal("Weight = " & Wt("Blnu/Blnu1a_2_300_Millimetres", 16, 12) & "kg", Label(2))
         Assert.Equal("Blnu1a", CurrentDxf)
-        Assert.Contains(Val(Table("Blnu/Blnu1a_2_300_Millimetres", 16, 3)), Printed())
+        Assert.Contains(Val(Cell("Blnu/Blnu1a_2_300_Millimetres.csv", 16, 3)), PrintedNumbers())
 
         Run(Sub()
                 Units = "Imperial" : SaveConfigs() : LoadConfigs()
@@ -127,7 +103,7 @@ Public Class GasketValveBlankNutStrainerTests
             End Sub)
         Assert.Equal("Blnu1a_2_300_Inches", DataBaseName1)
         Assert.Equal("Weight = " & Wt("Blnu/Blnu1a_2_300_Inches", 16, 12, 2.20462) & "lb", Label(2))
-        Assert.Contains(Val(Table("Blnu/Blnu1a_2_300_Inches", 16, 3)), Printed())
+        Assert.Contains(Val(Cell("Blnu/Blnu1a_2_300_Inches.csv", 16, 3)), PrintedNumbers())
     End Sub
 
     <Fact>
@@ -138,7 +114,7 @@ Public Class GasketValveBlankNutStrainerTests
         ' the table holds kg per 100 nuts
         Assert.Equal("Weight = " & Wt("Nuts/Nuts1", 16, 9, 0.01) & "kg", Label(2))
         Assert.Equal("Nuts1", CurrentDxf)
-        Assert.Contains(Val(Table("Nuts/Nuts1", 16, 3)), Printed())
+        Assert.Contains(Val(Cell("Nuts/Nuts1.csv", 16, 3)), PrintedNumbers())
 
         ' M33 (item 9 from row 3) is not made: the screen says so instead of keeping the M48 figures
         Click(Function() Forms.frmCyvibex.Btn1_9)
@@ -157,7 +133,7 @@ Public Class GasketValveBlankNutStrainerTests
         Click(Function() Forms.frmCyvibex.StrainersTab1)
         Assert.Equal("6"" NB Flanged Y Strainer 150#", Label(1))
         Assert.Equal("Weight = " & Wt("Srra/SrrA1_150", 16, 8) & "kg", Label(2))
-        Assert.Equal(Table("Srra/SrrA1_150", 16, 6) & """ NPT Drain", [Get](Function() ActiveDba(1, 16, 10)))
+        Assert.Equal(Cell("Srra/SrrA1_150.csv", 16, 6) & """ NPT Drain", [Get](Function() ActiveDba(1, 16, 10)))
 
         Click(Function() Forms.frmCyvibex.Btn2_2)
         Assert.Equal("6"" NB Flanged Y Strainer 300#", Label(1))

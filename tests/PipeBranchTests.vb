@@ -8,33 +8,13 @@ Imports TelvaRel.Module1
 <Collection("Program")>
 Public Class PipeBranchTests
 
-    Private Shared Function Label(n As Integer) As String
-        Return [Get](Function() Forms.frmCyvibex.Controls.Find("Label" & n, True)(0).Text)
-    End Function
-
     Private Shared Function Cell(col As Integer) As Double
         Return Val([Get](Function() CStr(ActiveDba(1, MainSize, col))))
-    End Function
-
-    ''' <summary>The table-1 figures the drawing prints (its DXF colour-5 value entities).</summary>
-    Private Shared Function Printed() As List(Of Double)
-        Return [Get](Function()
-                         Dim cells As New List(Of Double)
-                         For i = 1 To CInt(lc) - 1
-                             If lineMem(i, 6) = "1" Then cells.Add(Val(ActiveDba(1, MainSize, CInt(Math.Abs(Val(lineMem(i, 4)) - Val(lineMem(i, 2)))))))
-                         Next
-                         Return cells
-                     End Function)
     End Function
 
     ''' <summary>The captions a drop-down of the lower strip offers.</summary>
     Private Shared Function Offered(button As Func(Of ToolStripDropDownButton)) As String()
         Return [Get](Function() button().DropDownItems.Cast(Of ToolStripItem)().Where(Function(i) i.Available).Select(Function(i) i.Text).ToArray())
-    End Function
-
-    ''' <summary>Line n of the tab's settings file as the program saved it.</summary>
-    Private Shared Function Saved(tab As String, n As Integer) As String
-        Return IO.File.ReadAllLines(IO.Path.Combine(UserFolder, tab & ".set"))(n - 1)
     End Function
 
     <Fact>
@@ -50,7 +30,7 @@ Public Class PipeBranchTests
         Assert.Equal("6"" NB  Sch-XS Pipe by Schedule", Label(1))
         ' PipeXS row 16: (168.3 - 10.97) x 10.97 x 0.02466 = 42.56 kg/m; bore 168.3 - 2 x 10.97
         Assert.Equal("Wt =  42.56 kg/m", Label(2))
-        Assert.Contains(146.36, Printed())
+        Assert.Contains(146.36, PrintedNumbers())
     End Sub
 
     <Fact>
@@ -73,7 +53,7 @@ Public Class PipeBranchTests
         ' Piwt1_CarbonSteel_Metric 8" x 12.7: weight 64.64 kg/m; bore 219.1 - 2 x 12.7 = 193.7
         Assert.Equal("8"" Pipe x 12.7 Wall Thickness", Label(1))
         Assert.Equal("Wt =  64.64 kg/m", Label(2))
-        Assert.Contains(193.7, Printed())
+        Assert.Contains(193.7, PrintedNumbers())
     End Sub
 
     <Fact>
@@ -95,7 +75,7 @@ Public Class PipeBranchTests
         ' WolSTD 2" row: height 38, weight 0.8
         Assert.Equal("6"" x 2"" NB Weldolet Sch-STD", Label(1))
         Assert.Equal("Weight = 0.8kg", Label(2))
-        Assert.Contains(122.15, Printed())
+        Assert.Contains(122.15, PrintedNumbers())
     End Sub
 
     <Fact>
@@ -106,7 +86,7 @@ Public Class PipeBranchTests
         Assert.Equal("6"" x 3/4"" NB Buttweld Pipet Sch - STD", Label(1))
         ' Wbpi1_STD 3/4" row: height 61, weight 0.18; centre to end = 168.3 / 2 + 61
         Assert.Equal("Weight = 0.18kg", Label(2))
-        Assert.Contains(145.15, Printed())
+        Assert.Contains(145.15, PrintedNumbers())
         Run(Sub() Forms.frmCyvibex.Btn3_17.PerformClick())
         Assert.Equal("160", Saved("Wbpi1", 5))
         ' Wbpi1_160 3/4" row: weight 0.3
@@ -126,7 +106,7 @@ Public Class PipeBranchTests
         Run(Sub() Forms.frmCyvibex.mnuSafeSpans.PerformClick())
         Assert.Equal("Span1", ActiveTab)
         Assert.Equal("6"" NB  Sch-STD Pipe Safe Span", Label(1))
-        Assert.Contains(7863.0, Printed())
+        Assert.Contains(7863.0, PrintedNumbers())
         Assert.Equal("This span in limited by Stress", Label(3))
         Run(Sub() Forms.frmCyvibex.Btn1_8.PerformClick())
         Assert.Equal("10", Saved("Span1", 2))

@@ -4,23 +4,6 @@ Imports TelvaRel.Module1
 <Collection("Program")>
 Public Class ThreadedSocketweldTests
 
-    Private Shared Function Label(n As Integer) As String
-        Return [Get](Function() Forms.frmCyvibex.Controls("Label" & n).Text)
-    End Function
-
-    Private Shared Function Setting(tab As String, line As Integer) As String
-        Return IO.File.ReadAllLines(IO.Path.Combine(UserFolder, tab & ".set"))(line - 1)
-    End Function
-
-    ''' <summary>
-    ''' StartTrial in a process whose main window has already loaded once: StartUp is still "No"
-    ''' there, so the new window's first resize would redraw the sheet before the window exists.
-    ''' </summary>
-    Private Shared Sub Start()
-        Run(Sub() StartUp = "")
-        StartTrial()
-    End Sub
-
     Private Shared Sub ToImperial()
         Run(Sub()
                 Units = "Imperial" : SaveConfigs() : LoadConfigs()
@@ -30,7 +13,7 @@ Public Class ThreadedSocketweldTests
 
     <Fact>
     Public Sub ThreadedShowsTheElbowAndARatingOrUnitsChoiceSwitchesTheTable()
-        Start()
+        StartTrial()
         Run(Sub() Forms.frmCyvibex.FittingTab2.PerformClick())
         Assert.Equal("Ftsc1", ActiveTab)
         Assert.Equal("2+1/2"" NB " & Title & " 3000#", Label(1))
@@ -41,7 +24,7 @@ Public Class ThreadedSocketweldTests
         Assert.Equal("Ftsc1_Threaded_90deg_Elbow_6000_Millimetres", DataBaseName1)
         Assert.Equal("2+1/2"" NB " & Title & " 6000#", Label(1))
         Assert.Equal("Weight =  4.68 kg", Label(2))
-        Assert.Equal("6000#", Setting("Ftsc1", 7))
+        Assert.Equal("6000#", Saved("Ftsc1", 7))
 
         ToImperial()
         Assert.Equal("Ftsc1_Threaded_90deg_Elbow_6000_Inches", DataBaseName1)
@@ -50,7 +33,7 @@ Public Class ThreadedSocketweldTests
 
     <Fact>
     Public Sub SocketweldedShowsTheElbowAndARatingChoiceSwitchesTheTable()
-        Start()
+        StartTrial()
         Run(Sub() Forms.frmCyvibex.FittingTab3.PerformClick())
         Assert.Equal("Ftsw1", ActiveTab)
         Assert.Equal("2+1/2"" NB " & Title & " 3000#", Label(1))
@@ -61,12 +44,12 @@ Public Class ThreadedSocketweldTests
         Assert.Equal("Ftsw1_Socketwelded_90_Deg_Elbow_6000_Millimetres", DataBaseName1)
         Assert.Equal("2"" NB " & Title & " 6000#", Label(1))
         Assert.Equal("Weight =  2.23 kg", Label(2))
-        Assert.Equal({"6000#", "10"}, {Setting("Ftsw1", 7), Setting("Ftsw1", 2)})
+        Assert.Equal({"6000#", "10"}, {Saved("Ftsw1", 7), Saved("Ftsw1", 2)})
     End Sub
 
     <Fact>
     Public Sub SmallSizeSheetsNameTheSmallSizeFromTheCaptionRow()
-        Start()
+        StartTrial()
         Run(Sub() Forms.frmCyvibex.FittingTab3.PerformClick())
         Run(Sub()
                 ActiveTab = "Ftsw10" : SaveActiveTab() : Clicker()
@@ -75,7 +58,7 @@ Public Class ThreadedSocketweldTests
         ' Small size item 4 of 3/4 .. 2 is 1-1/2, shown as a decimal by the sheet
         Run(Sub() Forms.frmCyvibex.Btn2_4.PerformClick())
         Assert.Equal("2+1/2"" x 1.5"" NB " & Title & " 3000#", Label(1))
-        Assert.Equal("9", Setting("Ftsw10", 6))
+        Assert.Equal("9", Saved("Ftsw10", 6))
 
         ToImperial()
         Assert.Equal("Ftsw1030", DataBaseName1)
@@ -84,7 +67,7 @@ Public Class ThreadedSocketweldTests
 
     <Fact>
     Public Sub SizesAndRatingsNotMadeShowTheSheetsMessage()
-        Start()
+        StartTrial()
         Run(Sub() Forms.frmCyvibex.FittingTab2.PerformClick())
         Run(Sub() Forms.frmCyvibex.Btn1_11.PerformClick())      ' 3-1/2"
         Assert.Equal("Not manufactured with the selected parameters", Label(2))
@@ -99,7 +82,7 @@ Public Class ThreadedSocketweldTests
 
     <Fact>
     Public Sub The45DegreeElbowLaysOutItsOwnButtons()
-        Start()
+        StartTrial()
         Run(Sub() Forms.frmCyvibex.FittingTab2.PerformClick())
         Run(Sub() Forms.frmCyvibex.Btn2_1.PerformClick())       ' elbow at 2000#
         Run(Sub() Forms.frmCyvibex.Btn1_3.PerformClick())       ' 1/2"

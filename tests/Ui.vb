@@ -67,6 +67,44 @@ Friend Module Ui
         Return [Get](Function() Application.OpenForms.Cast(Of Form).Any(Function(f) f.Name = name AndAlso f.Visible))
     End Function
 
+    ''' <summary>Cell (row, col) of a shipped table, e.g. Cell("Ftbw/45ElbowSTD.csv", 16, 6).</summary>
+    Public Function Cell(file As String, row As Integer, col As Integer) As String
+        Return IO.File.ReadAllLines(IO.Path.Combine(AppContext.BaseDirectory, "Database", file))(row - 1).Split(","c)(col - 1)
+    End Function
+
+    Public Function Num(file As String, row As Integer, col As Integer) As Double
+        Return Double.Parse(Cell(file, row, col), Globalization.CultureInfo.InvariantCulture)
+    End Function
+
+    Public Function Label(n As Integer) As String
+        Return [Get](Function() Forms.frmCyvibex.Controls("Label" & n).Text)
+    End Function
+
+    ''' <summary>Line n of the tab's settings file as the program saved it.</summary>
+    Public Function Saved(tab As String, n As Integer) As String
+        Return IO.File.ReadAllLines(IO.Path.Combine(UserFolder, tab & ".set"))(n - 1)
+    End Function
+
+    ''' <summary>
+    ''' The table cells the drawing prints: its values and texts from table 1 (DXF colours 5 and 2)
+    ''' and its values from table 2 (colour 6).
+    ''' </summary>
+    Public Function Printed() As List(Of String)
+        Return [Get](Function()
+                         Dim cells As New List(Of String)
+                         For i = 1 To CInt(lc) - 1
+                             Dim col = CInt(Math.Abs(Val(lineMem(i, 4)) - Val(lineMem(i, 2))))
+                             If lineMem(i, 6) = "1" Or lineMem(i, 6) = "6" Then cells.Add(ActiveDba(1, MainSize, col))
+                             If lineMem(i, 6) = "99" Then cells.Add(ActiveDba(2, MainSize, col))
+                         Next
+                         Return cells
+                     End Function)
+    End Function
+
+    Public Function PrintedNumbers() As List(Of Double)
+        Return Printed().Select(Function(p) Val(p)).ToList()
+    End Function
+
     ''' <summary>
     ''' A new start of the program, as a new process makes it: its windows closed, the StartUp
     ''' flag unset, then the splash window that begins every start. The user's files stay.
