@@ -18,7 +18,6 @@ Public Class frmNetLicPath
     End Sub
 
     Private Sub Button2_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Button2.Click
-        frmNewStartup.Show()
         Me.Close()
     End Sub
 
