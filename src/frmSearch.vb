@@ -1,9 +1,5 @@
 Public Class frmSearch
 
-    Private Sub frmSearch_Load(ByVal sender As Object, ByVal e As System.EventArgs) Handles MyBase.Load
-        LoadSearchFile()
-    End Sub
-
     Private Sub frmSearch_FormClosed(sender As Object, e As System.Windows.Forms.FormClosedEventArgs) Handles Me.FormClosed
         SearchFormOpen = False
     End Sub
