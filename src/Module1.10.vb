@@ -43,6 +43,7 @@ Partial Module Module1
             frmCyvibex.Combo1.Visible = False
             frmCyvibex.StatusStrip_Tab_Label.Visible = False
         Else
+            frmCyvibex.StatusStrip_Tab_Label.Visible = True
             ' Without a local path only the picker stays visible.
             If LocalPathActive Then
                 frmCyvibex.ToolStripButton1.Visible = True
@@ -58,5 +59,8 @@ Partial Module Module1
                 frmCyvibex.Combo1.Visible = True
             End If
         End If
+        ' Mono doesn't lay the strips out again after an item's width changes.
+        frmCyvibex.StatusStrip2.PerformLayout()
+        frmCyvibex.StatusStrip3.PerformLayout()
     End Sub
 End Module

@@ -1367,6 +1367,7 @@ Partial Class frmCyvibex
         Me.StatusStrip2.AutoSize = False
         Me.StatusStrip2.BackColor = System.Drawing.Color.Gray
         Me.StatusStrip2.Dock = System.Windows.Forms.DockStyle.None
+        Me.StatusStrip2.LayoutStyle = System.Windows.Forms.ToolStripLayoutStyle.Table
         Me.StatusStrip2.GripMargin = New System.Windows.Forms.Padding(-10)
         Me.StatusStrip2.Items.AddRange(New System.Windows.Forms.ToolStripItem() {Me.ToolStripButton1, Me.ToolStripButton2, Me.Combo1, Me.ToolStripButton3, Me.ToolStripButton4, Me.Btn1, Me.Btn2, Me.Btn3, Me.Btn4, Me.Btn5, Me.Btn6, Me.ToolStripStatusLabel8, Me.ToolStripComboBox6, Me.ToolStripTextBox3, Me.ToolStripStatusLabel9, Me.ToolStripButton15, Me.ToolStripButton17, Me.ToolStripButton9, Me.ToolStripButton18})
         Me.StatusStrip2.Location = New System.Drawing.Point(0, 55)

@@ -118,6 +118,9 @@ Partial Public Class frmCyvibex
     End Sub
     Private Sub frmCyvibex_SizeChanged(ByVal sender As Object, ByVal e As System.EventArgs) Handles Me.SizeChanged
 
+        ' The lower strip spans the window, so its spring label puts Find, Quick Print, Settings
+        ' and Support at the window's right edge.
+        StatusStrip2.Width = Me.ClientSize.Width
         ' This handler does nothing until Load has finished. Below 500 pixels of height, labels 4
         ' to 7 are hidden.
         If StartUp = "No" Then

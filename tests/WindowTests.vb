@@ -97,4 +97,25 @@ Public Class WindowTests
         Assert.Equal(before + 1, IO.Directory.GetFiles(pdfs).Length)
         Assert.Contains("/Width " & (650 - border), page)
     End Sub
+    <Fact>
+    Public Sub TheLowerStripKeepsItsButtonsInsideTheWindowAndApart()
+        StartTrial()
+        Dim check = Sub()
+                        Dim f = Forms.frmCyvibex
+                        Assert.False(f.Combo1.Bounds.IntersectsWith(f.Btn1.Bounds))
+                        Assert.True(f.StatusStrip_Tab_Label.Visible)
+                        Assert.InRange((f.StatusStrip_Btn1_Label.Bounds.Left + f.StatusStrip_Btn1_Label.Bounds.Right) \ 2, f.Btn1.Bounds.Left, f.Btn1.Bounds.Right)
+                        For Each b In {f.ToolStripButton15, f.ToolStripButton17, f.ToolStripButton9, f.ToolStripButton18}
+                            Assert.InRange(b.Bounds.Right, 1, f.ClientSize.Width)
+                        Next
+                    End Sub
+        Run(check)
+        Run(Sub() Forms.frmCyvibex.FittingTab2.PerformClick())
+        Run(check)
+        Run(Sub()
+                Forms.frmCyvibex.FlangeTab11.PerformClick()
+                Forms.frmCyvibex.FlangeTab1.PerformClick()
+            End Sub)
+        Run(check)
+    End Sub
 End Class
