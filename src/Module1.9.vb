@@ -585,6 +585,8 @@ Partial Module Module1
             If I <= TitleArrayQty Then frmCyvibex.Combo1.DropDownItems(I - 1).Text = TitleArray(I)
         Next I
         frmCyvibex.Combo1.Text = Title
+        ' Every sheet starts from blank header labels, so none keeps a line of the sheet before.
+        ClearHeaderText()
         frmCyvibex.Btn1.ToolTipText = "Btn1"
         frmCyvibex.Btn2.ToolTipText = "Btn2"
         frmCyvibex.Btn3.ToolTipText = "Btn3"

@@ -65,7 +65,9 @@ Public Class CalculatorTests
     <Fact>
     Public Sub WallThicknessTakesTypedTemperature()
         StartTrial()
+        Run(Sub() Forms.frmCyvibex.mnuPipeFlexibility.PerformClick())
         Open("Pwal1")
+        Assert.DoesNotContain(Enumerable.Range(1, 7).Select(AddressOf Label), Function(l) l.Contains("Temp:"))
         Dim pwal As Func(Of Form) = Function() Forms.frmDataInput_Pwal
         Run(Sub() Forms.frmCyvibex.Btn4.PerformClick())
         Assert.True(Shown("frmDataInput_Pwal"))

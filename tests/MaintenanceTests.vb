@@ -16,7 +16,7 @@ Public Class MaintenanceTests
             Threading.Thread.Sleep(200)
         Next
         Dim sizes = [Get](Function() Enumerable.Range(MinMainSize, LineQtyDbase1 - MinMainSize + 1).Select(Function(r) ActiveDba(1, r, 1)).ToList())
-        Assert.Equal(sizes, seen.Distinct())
+        Assert.Equal(sizes, seen.Where(Function(t) t <> "").Distinct())
         Assert.StartsWith(sizes.Last() & """ NB ", [Get](Function() Forms.frmCyvibex.Label1.Text))
     End Sub
 

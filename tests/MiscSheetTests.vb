@@ -145,5 +145,7 @@ Public Class GasketValveBlankNutStrainerTests
             Assert.Equal("6"" NB " & entry.Item3 & " 150#", Label(1))
             Assert.Equal(entry.Item2, CurrentDxf)
         Next
+        ' Bath Tub, after Top Hat, has no long option: no weight of Top Hat's stays
+        Assert.Equal("", Label(3))
     End Sub
 End Class
