@@ -57,6 +57,28 @@ Public Class PipeBranchTests
     End Sub
 
     <Fact>
+    Public Sub PipeByWallThicknessKeepsItsPipeAcrossUnitChanges()
+        StartTrial()
+        Run(Sub()
+                Forms.frmCyvibex.PipeTab2.PerformClick()
+                Forms.frmCyvibex.ToolStripButton9.PerformClick()
+            End Sub)
+        Dim pick = Sub(box As String, item As String) Run(Sub() CType(Forms.frmConfigs.Controls(box), ComboBox).SelectedItem = item)
+        pick("ComboBox2", "Millimeters")
+        Assert.Equal("150 Pipe x 7.11 Wall Thickness", Label(1))
+        pick("ComboBox1", "Imperial")
+        Assert.Equal("150 Pipe x 0.280"" Wall Thickness", Label(1))
+        Assert.Equal("0.280", Saved("Piwt1", 13))
+        pick("ComboBox2", "Inches")
+        Assert.Equal("6"" Pipe x 0.280"" Wall Thickness", Label(1))
+        Run(Sub() Forms.frmCyvibex.Btn2_3.PerformClick())
+        Assert.Equal("6"" Pipe x 0.432"" Wall Thickness", Label(1))
+        pick("ComboBox1", "Metric")
+        Assert.Equal("6"" Pipe x 10.97 Wall Thickness", Label(1))
+        Assert.Equal("Wt =  42.56 kg/m", Label(2))
+    End Sub
+
+    <Fact>
     Public Sub OletGivesItsWeightAndCentreToFace()
         StartTrial()
         Assert.True([Get](Function() Forms.frmCyvibex.WeldedBranchTab1.Available AndAlso Forms.frmCyvibex.WeldedBranchTab2.Available AndAlso Forms.frmCyvibex.mnuSafeSpans.Available))
