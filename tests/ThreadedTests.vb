@@ -66,6 +66,19 @@ Public Class ThreadedSocketweldTests
     End Sub
 
     <Fact>
+    Public Sub HexReducingNippleReadsTheSmallSizesE2ApartFromTheHex()
+        StartTrial()
+        Run(Sub() Forms.frmCyvibex.FittingTab2.PerformClick())
+        Run(Sub() Forms.frmCyvibex.Combo1_Tab15.PerformClick())
+        ' the largest nipple, 2" (row 10), and its largest small size, 1-1/2" (column 2 + 9)
+        Assert.Equal("2"" x 1.5"" NB " & Title & " 3000#", Label(1))
+        Dim e2 = Num("Ftsc/Ftsc1530_Millimetres.csv", 10, 11)
+        Assert.Contains(e2, PrintedNumbers())
+        ' overall length: E + hex + E2
+        Assert.Equal(Num("Ftsc/Ftsc1530_Millimetres.csv", 10, 4) + Num("Ftsc/Ftsc1530_Millimetres.csv", 10, 12) + e2, Val([Get](Function() ActiveDba(1, 10, 16))), 3)
+    End Sub
+
+    <Fact>
     Public Sub SizesAndRatingsNotMadeShowTheSheetsMessage()
         StartTrial()
         Run(Sub() Forms.frmCyvibex.FittingTab2.PerformClick())
