@@ -97,6 +97,7 @@ Public Class WindowTests
         Assert.Equal(before + 1, IO.Directory.GetFiles(pdfs).Length)
         Assert.Contains("/Width " & (650 - border), page)
     End Sub
+
     <Fact>
     Public Sub TheLowerStripKeepsItsButtonsInsideTheWindowAndApart()
         StartTrial()
