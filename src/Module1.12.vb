@@ -365,14 +365,20 @@ Partial Module Module1
         frmCyvibex.Btn1.ToolTipText = "Size"
         frmCyvibex.Btn2.ToolTipText = "ASME Class"
         DesigBtns()
-        ' The button states here are set on the form only. ASMEClassEnabled and ChkType keep
-        ' whatever values they already held.
+        ChkType = "U_C_Z"
+        ' The button states here are set on the form and in ASMEClassEnabled together.
         frmCyvibex.Btn2_1.Enabled = False
+        ASMEClassEnabled(1) = "False"
         frmCyvibex.Btn2_3.Enabled = False
+        ASMEClassEnabled(3) = "False"
         frmCyvibex.Btn2_4.Enabled = False
+        ASMEClassEnabled(4) = "False"
         frmCyvibex.Btn2_5.Enabled = False
+        ASMEClassEnabled(5) = "False"
         frmCyvibex.Btn2_6.Enabled = False
+        ASMEClassEnabled(6) = "False"
         frmCyvibex.Btn2_7.Enabled = False
+        ASMEClassEnabled(7) = "False"
         If ActiveDba(1, MainSize, Sensor1) = "" Or ActiveDba(1, MainSize, Sensor1) = "N/A" Then
             ErrorMessageSizeClass()
         Else
