@@ -69,14 +69,12 @@ Partial Module Module1
     End Sub
     Public Sub Flbx2_Headers()
         frmCyvibex.Label1.Text = ActiveDba(1, MainSize, ListCol) + ListUnitsSign + " NB " + Title + " " + APIRatingMenuItem(APIRatingIndex)
-        ' The cell is multiplied before Val, so it must hold numeric text. A blank or non-numeric
-        ' cell raises an InvalidCastException instead of reading as 0 as it does in the other
-        ' header routines.
-        TempString = Math.Round(Val(ActiveDba(1, MainSize, 20) * WeightFactor) * 100) / 100
+        ' Val reads a blank or non-numeric cell as 0, as it does in the other header routines.
+        TempString = Math.Round(Val(ActiveDba(1, MainSize, 20)) * WeightFactor * 100) / 100
         FormatDim()
         frmCyvibex.Label2.Text = "Flange Wt =  " + TempString + " " + WeightSign
-        ' Same rule as the flange weight above: the bolting weight cell must hold numeric text.
-        TempString = Math.Round(Val(ActiveDba(1, MainSize, 22) * WeightFactor) * 100) / 100
+        ' Same rule as the flange weight above: a blank bolting weight cell reads as 0.
+        TempString = Math.Round(Val(ActiveDba(1, MainSize, 22)) * WeightFactor * 100) / 100
         FormatDim()
         frmCyvibex.Label3.Text = "Studbolts and Nuts Wt =  " + TempString + " " + WeightSign
         ActiveDba(1, MainSize, 50) = "Max"
