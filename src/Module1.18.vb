@@ -22,7 +22,6 @@ Partial Module Module1
         ActiveDba(1, MainSize, 32) = "Holes" 'addDetails of coupling sixe
         ActiveDba(1, MainSize, 33) = "Dia" 'addDetails of coupling sixe
         ActiveDba(1, MainSize, 34) = "23*" 'addDetails of coupling sixe
-        frmCyvibex.Label2.Text = ""
         frmCyvibex.Label3.Text = ""
         frmCyvibex.Label4.Text = ""
         frmCyvibex.Label5.Text = ""
@@ -48,7 +47,6 @@ Partial Module Module1
         ActiveDba(1, MainSize, 32) = "Holes" 'addDetails of coupling sixe
         ActiveDba(1, MainSize, 33) = "Dia" 'addDetails of coupling sixe
         ActiveDba(1, MainSize, 34) = "23*" 'addDetails of coupling sixe
-        frmCyvibex.Label2.Text = ""
         frmCyvibex.Label3.Text = ""
         frmCyvibex.Label4.Text = ""
         frmCyvibex.Label5.Text = ""
@@ -141,15 +139,14 @@ Partial Module Module1
     Public Sub Flaa1_Headers()
         frmCyvibex.Label1.Text = ActiveDba(1, MainSize, ListCol) & ListUnitsSign & " NB " & Title & " " & ASMEClass & " " & Face
         ' Rounds the weight to the nearest 5 units, e.g. 37.3 / 5 = 7.46 → 7 → 35. Math.Round
-        ' defaults to round-half-to-even, so 62.5 gives 12.5 → 12 → 60. The cell is converted
-        ' implicitly rather than through Val, so a blank or non-numeric cell raises an error here
-        ' instead of giving 0.
-        TempString = Math.Round(ActiveDba(1, MainSize, 27) * WeightFactor / 5) * 5
+        ' defaults to round-half-to-even, so 62.5 gives 12.5 → 12 → 60. Val reads a blank or
+        ' non-numeric cell as 0.
+        TempString = Math.Round(Val(ActiveDba(1, MainSize, 27)) * WeightFactor / 5) * 5
         ' TempString is assigned before FormatDim is called because the label text is built from
         ' TempString afterwards.
         FormatDim()
         frmCyvibex.Label2.Text = "Flange Wt = " & TempString & " " & WeightSign
-        TempString = ActiveDba(1, MainSize, (39 + FaceIndex))
+        TempString = Math.Round(Val(ActiveDba(1, MainSize, (39 + FaceIndex))) * WeightFactor, 2)
         FormatDim()
         frmCyvibex.Label3.Text = "S/Bolts and Nuts = " & TempString & " " & WeightSign
         ' Columns 60 and 61 hold hole count and hole diameter text here, but numeric small-size

@@ -143,6 +143,7 @@ Public Class FlangeTests
         Open(Function() Forms.frmCyvibex.FlangeTab7)
         Assert.Equal("Flg300", DataBaseName1)
         Assert.Equal("1+1/4"" x 1/4"" NB Threaded Reducing Flange 300# RF", Label(1))
+        Assert.Equal("Flange Wt =  " & Cell("Flan/Flg300.csv", 8, 27) & " kg", Label(2))
         Assert.Equal("Flre1a", CurrentDxf)                ' small size at or below the limit
         Assert.Contains("Tapped blind flange", Printed())
         Pick(Function() Forms.frmCyvibex.Btn2_2)           ' small size 1/2"
