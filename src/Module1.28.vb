@@ -144,7 +144,7 @@ Partial Module Module1
         TempString = ActiveDba(1, MainSize, SmallSize + 41)
         If TempString <> "N/A" Then
             TempString = Val(ActiveDba(1, MainSize, SmallSize + 41)) * WeightFactor
-            TempString = Math.Round(Val(TempString), 2)
+            TempString = Math.Round(CDbl(TempString), 2)
         End If
         frmCyvibex.Label2.Text = "Weight =  " & TempString & " " & WeightSign
         frmCyvibex.Label3.Text = ""
