@@ -120,7 +120,7 @@ Partial Module Module1
 
     Public Sub Vlfl1Headers()
         frmCyvibex.Label1.Text = ActiveDba(1, MainSize, ListCol) & ListUnitsSign & " NB " & Title & " " & ASMEClass & " " & Face
-        TempString = Math.Round(ActiveDba(1, MainSize, 11) * WeightFactor, 2)
+        TempString = Math.Round(Val(ActiveDba(1, MainSize, 11)) * WeightFactor, 2)
         frmCyvibex.Label2.Text = "Valve Weight = " & TempString & WeightSign
 
         'Setup Labels
