@@ -79,7 +79,9 @@ Partial Module Module1
 
         Dim p As New Pen(System.Drawing.Color.Red)
         g = frmCyvibex.CreateGraphics()
-        b1 = New System.Drawing.Bitmap(frmCyvibex.Width, frmCyvibex.Height, frmCyvibex.CreateGraphics)
+        If b1 IsNot Nothing Then b1.Dispose()
+        b1 = New System.Drawing.Bitmap(frmCyvibex.Width, frmCyvibex.Height, g)
+        g.Dispose()
         g = Graphics.FromImage(b1)
 
         Font14Bold = New System.Drawing.Font("Verdana", 16, System.Drawing.FontStyle.Bold)
@@ -129,8 +131,16 @@ Partial Module Module1
         g.FillRectangle(whitebrush, -200, -200, frmCyvibex.Width * 3, frmCyvibex.Height * 3)
 
         p.Dispose()
+        whitebrush.Dispose()
+        LongBrush.Dispose()
+        Font14Bold.Dispose()
+        Font26Bold.Dispose()
+        leftFormat.Dispose()
+        rightFormat.Dispose()
         g.Dispose()
-        frmCyvibex.CreateGraphics.DrawImage(b1, 0, 0)
+        Using gForm As Graphics = frmCyvibex.CreateGraphics()
+            gForm.DrawImage(b1, 0, 0)
+        End Using
 
     End Sub
 
