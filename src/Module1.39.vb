@@ -70,8 +70,8 @@ Partial Module Module1
             If ASMEClass2 = "900#" Then frmCyvibex.Btn5_5.Checked = True
             If ASMEClass2 = "1500#" Then frmCyvibex.Btn5_6.Checked = True
             If ASMEClass2 = "2500#" Then frmCyvibex.Btn5_7.Checked = True
-            If MainSize - MinMainSize + 1 = 8 Then frmCyvibex.Btn5_8.Checked = True
-            If MainSize - MinMainSize + 1 = 9 Then frmCyvibex.Btn5_9.Checked = True
+            If frmCyvibex.Btn5_8.Text <> "" AndAlso ASMEClass2 = frmCyvibex.Btn5_8.Text Then frmCyvibex.Btn5_8.Checked = True
+            If frmCyvibex.Btn5_9.Text <> "" AndAlso ASMEClass2 = frmCyvibex.Btn5_9.Text Then frmCyvibex.Btn5_9.Checked = True
         End If
     End Sub
     ''' <summary>
