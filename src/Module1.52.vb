@@ -68,8 +68,10 @@ Partial Module Module1
         frmCyvibex.Label3.Text = "S/Bolts and Nuts =  " & TempString & " " & WeightSign
         frmCyvibex.Label6.Top = frmCyvibex.StatusStrip1.Top - frmCyvibex.Label6.Height - 8
         frmCyvibex.Label6.Text = "StudBolt Size : " & ActiveDba(1, MainSize, 21) & Chr(34) & " UNC  (or M" & ActiveDba(1, MainSize, 26) & ")  x " & ActiveDba(1, MainSize, 22 + FaceIndex) & Inchsign & " Long"
+        If Face <> "RTJ" Then frmCyvibex.Label5.Text = ""
         frmCyvibex.Label5.Top = frmCyvibex.Label6.Top - frmCyvibex.Label5.Height - 8
         If Face = "RTJ" Then frmCyvibex.Label5.Text = "RTJ Distance Between Flgs : " & ActiveDba(1, MainSize, 16) & Inchsign
+        If Face <> "RTJ" Then frmCyvibex.Label4.Text = ""
         frmCyvibex.Label4.Top = frmCyvibex.Label5.Top - frmCyvibex.Label4.Height - 8
         If Face = "RTJ" Then frmCyvibex.Label4.Text = "RTJ Ring No : " & ActiveDba(1, MainSize, 15)
         frmCyvibex.Label7.Text = ActivitySpecLong
@@ -297,9 +299,9 @@ Partial Module Module1
         Dim sourceFile As String
         Dim destFile As String
         If AppName = "Cyvibex" Then
-            ' Kill raises an error if no file matches, and there is no error handler here, so the
-            ' old copy must exist.
-            Kill("C:\Active\raltavan\Apps\Windows Desktop\Cyvibex-Pro 12.0\bin\Release\Cyvibex 1.0.exe")
+            ' Kill raises an error if no file matches, and there is no error handler here, so it
+            ' runs only when the old copy exists.
+            If System.IO.File.Exists("C:\Active\raltavan\Apps\Windows Desktop\Cyvibex-Pro 12.0\bin\Release\Cyvibex 1.0.exe") Then Kill("C:\Active\raltavan\Apps\Windows Desktop\Cyvibex-Pro 12.0\bin\Release\Cyvibex 1.0.exe")
             sourceFile = "C:\Active\raltavan\Apps\Windows Desktop\Cyvibex-Pro 12.0\bin\Release\Cyvibex-Pro 12.0.exe"
             destFile = "C:\Active\raltavan\Apps\Windows Desktop\Cyvibex-Pro 12.0\bin\Release\Cyvibex 1.0.exe"
             If System.IO.File.Exists(sourceFile) = True Then
@@ -310,7 +312,7 @@ Partial Module Module1
             End If
         End If
         If AppName = "Cyvibex-Plus" Then
-            Kill("C:\Active\raltavan\Apps\Windows Desktop\Cyvibex-Pro 12.0\bin\Release\Cyvibex-Plus 1.0.exe")
+            If System.IO.File.Exists("C:\Active\raltavan\Apps\Windows Desktop\Cyvibex-Pro 12.0\bin\Release\Cyvibex-Plus 1.0.exe") Then Kill("C:\Active\raltavan\Apps\Windows Desktop\Cyvibex-Pro 12.0\bin\Release\Cyvibex-Plus 1.0.exe")
             sourceFile = "C:\Active\raltavan\Apps\Windows Desktop\Cyvibex-Pro 12.0\bin\Release\Cyvibex-Pro 12.0.exe"
             destFile = "C:\Active\raltavan\Apps\Windows Desktop\Cyvibex-Pro 12.0\bin\Release\Cyvibex-Plus 1.0.exe"
             If System.IO.File.Exists(sourceFile) = True Then
@@ -337,6 +339,7 @@ Partial Module Module1
                 Content = Content & infile.ReadLine() & Chr(13) & Chr(10)
 
             Loop
+            infile.Close()
             frmAbout.TextBox1.Text = Content
         Else
             ' When the file is missing, the TextBox keeps its previous text.
