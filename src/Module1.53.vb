@@ -42,7 +42,7 @@ Partial Module Module1
                     If Trim(lineVar2(lvp + 6)) = "5" Then colr = 1
                     If Trim(lineVar2(lvp + 6)) = "6" Then colr = 99
                     If Trim(lineVar2(lvp + 6)) = "7" Then colr = 9
-                    lineMem(lc, 1) = lineVar2(linetype(1))
+                    lineMem(lc, 1) = linetype(1)
                     ' Coordinates are kept to three decimals, e.g. 12.34567 becomes 12.346.
                     lineMem(lc, 2) = Math.Round(Val(lineVar2(lvp + 10)) * 1000) / 1000
                     lineMem(lc, 3) = Math.Round(Val(lineVar2(lvp + 12)) * 1000) / 1000
@@ -63,8 +63,10 @@ Partial Module Module1
         ' To do your drawing you need a Graphics object
         Dim g As Graphics = frmCyvibex.CreateGraphics
 
-        b1 = New Bitmap(frmCyvibex.Width, frmCyvibex.Height, frmCyvibex.CreateGraphics)
+        If b1 IsNot Nothing Then b1.Dispose()
+        b1 = New Bitmap(frmCyvibex.Width, frmCyvibex.Height, g)
 
+        g.Dispose()
         g = Graphics.FromImage(b1)
 
 
@@ -290,10 +292,19 @@ Partial Module Module1
 
 
         pen1.Dispose()
+        pen5.Dispose()
+        font1.Dispose()
+        font2.Dispose()
+        brush1.Dispose()
+        brushB.Dispose()
+        sf.Dispose()
+        sf2.Dispose()
 
         g.Dispose()
 
-        frmCyvibex.CreateGraphics.DrawImage(b1, 0, 0)
+        Using gForm As Graphics = frmCyvibex.CreateGraphics
+            gForm.DrawImage(b1, 0, 0)
+        End Using
 
 
     End Sub
