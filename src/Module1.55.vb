@@ -19,9 +19,9 @@ Partial Module Module1
 
         For G = 1 To SectorQty
             ' Only sector names exactly four characters long have their folder purged.
-            If Len(Sector(G)) = 4 Then
+            If Len(Sector(2 * G - 1)) = 4 Then
 
-                A = Sector(G)
+                A = Sector(2 * G - 1)
 
                 Application.DoEvents()
                 Kill("Database/" & A & "/*.bak")
@@ -349,7 +349,7 @@ Partial Module Module1
         frmCyvibex.Btn1.ToolTipText = "Size"
         frmCyvibex.Btn2.ToolTipText = "ASME Class"
         Call DesigBtns()
-        ChkType = "U_F_C_Z"
+        ChkType = "U_C_Z"
         frmCyvibex.Btn2_3.Enabled = False
         ASMEClassEnabled(3) = False
 
