@@ -402,7 +402,7 @@ Partial Module Module1
         TabbQty = 13
         MinMainSize = 5
         LowerLimit = 5
-        HigherLimit = MainSize = 1
+        HigherLimit = MainSize
         If Units = "Imperial" Then
             Inchsign = Chr(34)
             WeightFactor = 2.20462
@@ -485,7 +485,7 @@ Partial Module Module1
         TabbQty = 13
         MinMainSize = 5
         LowerLimit = 5
-        HigherLimit = MainSize = 1
+        HigherLimit = MainSize
         If Units = "Imperial" Then
             Inchsign = Chr(34)
             WeightFactor = 2.20462
