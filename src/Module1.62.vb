@@ -520,7 +520,7 @@ Partial Module Module1
         frmCyvibex.Btn3_4.Enabled = False
         RatingEnabled(4) = False
         If ActiveDba(1, MainSize, Sensor1) = "" Or ActiveDba(1, MainSize, Sensor1) = "N/A" Then ' if table is bigger then loaded data base , no data for single tabs are there
-            ErrorMessageSizeClass() ' calling messege box sub
+            ErrorMessageSizeRating() ' calling messege box sub
         Else
             Wbpi9_Headers() ' calling sub for setting colomn header on the table of sub form 0 (dialog form)
             GotoForm() ' calling sub for activating the dialgform
