@@ -190,8 +190,8 @@ Partial Module Module1
     End Sub
     Sub Srra4_Headers()
 
-        ' The size text comes from column 1 every time, not from ListCol.
-        frmCyvibex.Label1.Text = ActiveDba(1, MainSize, 1) & ListUnitsSign & " NB " & Title
+        ' The size text comes from the ListCol column.
+        frmCyvibex.Label1.Text = ActiveDba(1, MainSize, ListCol) & ListUnitsSign & " NB " & Title
         TempString = Math.Round(Val(ActiveDba(1, MainSize, 8)) * WeightFactor, 2)
         frmCyvibex.Label2.Text = "Weight = " & TempString & WeightSign
         frmCyvibex.Label3.Text = ""
