@@ -286,6 +286,11 @@ Partial Module Module1
         LoadDataBase1()
         LoadDataBase2()
         LoadDataBase3()
+        If MainSize > LineQtyDbase1 Then
+            MainSize = LineQtyDbase1
+            SaveSettings()
+            Clicker()
+        End If
         frmCyvibex.Btn1.ToolTipText = "Pipe 1 Size"
         frmCyvibex.Btn2.ToolTipText = "Pipe 1 ASME Class"
         frmCyvibex.Btn3.ToolTipText = "Pipe 1 Insulation Thickness"
