@@ -396,7 +396,7 @@ Partial Module Module1
         frmCyvibex.Btn4_1.Text = "Full"
         frmCyvibex.Btn4_2.Text = "Empty"
         frmCyvibex.Btn4.Text = FullorEmpty
-        frmCyvibex.StatusStrip_Btn4_Label.Text = "Full"
+        frmCyvibex.StatusStrip_Btn4_Label.Text = "Full or Empty"
     End Sub
 
     Public Sub DesigBtn4ForFace()
