@@ -222,6 +222,7 @@ JumpMark:
                     If c = 1 Then
                         ActiveTab = A
                     End If
+                    c = c + 1
                 Loop
             End Using
         Catch ex
@@ -232,6 +233,7 @@ JumpMark:
                     If c = 1 Then
                         ActiveTab = A
                     End If
+                    c = c + 1
                 Loop
             End Using
         End Try
@@ -257,6 +259,7 @@ JumpMark:
                     If c = 1 Then
                         ActiveTab = A
                     End If
+                    c = c + 1
                 Loop
             End Using
         Catch ex
@@ -267,6 +270,7 @@ JumpMark:
                     If c = 1 Then
                         ActiveTab = A
                     End If
+                    c = c + 1
                 Loop
             End Using
         End Try
