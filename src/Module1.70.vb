@@ -258,7 +258,7 @@ Partial Module Module1
             ' 63.5, stored as 64, and 8 in = 203.2, stored as 203.
             InsThkForCalc(1) = 0
             InsThkForCalc(2) = 25
-            InsThkForCalc(3) = 32
+            InsThkForCalc(3) = 38
             InsThkForCalc(4) = 51
             InsThkForCalc(5) = 64
             InsThkForCalc(6) = 76

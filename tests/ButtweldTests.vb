@@ -81,5 +81,14 @@ Public Class CompositeSpacingTests
         Dim a = Num("Flom/Flg150.csv", 16, 3) / 2 + 25 + Num("Pipe/PipeSTD.csv", 6, 3) / 2
         Dim b = Num("Flom/Flg150.csv", 6, 3) / 2 + 25 + Num("Pipe/PipeSTD.csv", 16, 3) / 2
         Assert.Equal(Math.Max(a, b), CDbl(ActiveDba(1, 16, 26)), 3)
+
+        ' insulated pipes in inches: 1.5" of insulation counts as 38 mm
+        Run(Sub()
+                Units = "Imperial" : SaveConfigs() : LoadConfigs()
+            End Sub)
+        Run(Sub() Forms.frmCyvibex.Combo1_Tab2.PerformClick())
+        Run(Sub() Forms.frmCyvibex.Btn2_3.PerformClick())
+        Run(Sub() Forms.frmCyvibex.Btn4_1.PerformClick())
+        Assert.Equal(Num("Pipe/PipeSTD.csv", 16, 3) / 2 + 38 + 25.4 + Num("Pipe/PipeSTD.csv", 6, 3) / 2, CDbl(ActiveDba(1, 16, 26)), 3)
     End Sub
 End Class
