@@ -77,7 +77,7 @@ Partial Module Module1
             ' Index 0 is never used, so the arrays need at least 10 elements.
             InsThkForCalc(1) = 0
             InsThkForCalc(2) = 25
-            InsThkForCalc(3) = 32
+            InsThkForCalc(3) = 38
             InsThkForCalc(4) = 51
             InsThkForCalc(5) = 64
             InsThkForCalc(6) = 76
