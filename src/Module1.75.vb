@@ -286,7 +286,7 @@ FoundIt:
 				frmDataInput_Psiz.TextBox1.Refresh()
 				Exit Sub
 			ElseIf Units = "Metric" Then
-				TempString = CStr(Flowrate / 0.0689475728)
+				TempString = CStr(Flowrate * 0.0689475728)
 				FormatDim()
 				frmDataInput_Psiz.TextBox1.Text = TempString
 				frmDataInput_Psiz.TextBox1.Refresh()
