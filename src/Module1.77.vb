@@ -217,6 +217,7 @@ Partial Module Module1
         ' whatever value it held before.
         If ASMEClass = "150#" Then
             DesigTempPress1_150()
+            DesignPressure = Ptem_Press(1)
             ' Scans from the top band down, and the first lower bound that DesTemp exceeds picks
             ' the band. A temperature equal to a table point gives A = 1 and that point's
             ' pressure. For example, 250 °F at 150# matches at x = 4: A = 0.5, pressure = 260 - 30
@@ -233,6 +234,7 @@ Partial Module Module1
         End If
         If ASMEClass = "300#" Then
             DesigTempPress1_300()
+            DesignPressure = Ptem_Press(1)
             For x = 11 To 1 Step -1
                 If DesTemp > Ptem_Temp(x - 1) Then
                     A = (DesTemp - Ptem_Temp(x - 1)) / (Ptem_Temp(x) - Ptem_Temp(x - 1))
@@ -243,6 +245,7 @@ Partial Module Module1
         End If
         If ASMEClass = "600#" Then
             DesigTempPress1_600()
+            DesignPressure = Ptem_Press(1)
             For x = 11 To 1 Step -1
                 If DesTemp > Ptem_Temp(x - 1) Then
                     A = (DesTemp - Ptem_Temp(x - 1)) / (Ptem_Temp(x) - Ptem_Temp(x - 1))
@@ -253,6 +256,7 @@ Partial Module Module1
         End If
         If ASMEClass = "900#" Then
             DesigTempPress1_900()
+            DesignPressure = Ptem_Press(1)
             For x = 11 To 1 Step -1
                 If DesTemp > Ptem_Temp(x - 1) Then
                     A = (DesTemp - Ptem_Temp(x - 1)) / (Ptem_Temp(x) - Ptem_Temp(x - 1))
@@ -263,6 +267,7 @@ Partial Module Module1
         End If
         If ASMEClass = "1500#" Then
             DesigTempPress1_1500()
+            DesignPressure = Ptem_Press(1)
             For x = 11 To 1 Step -1
                 If DesTemp > Ptem_Temp(x - 1) Then
                     A = (DesTemp - Ptem_Temp(x - 1)) / (Ptem_Temp(x) - Ptem_Temp(x - 1))
