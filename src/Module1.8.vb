@@ -128,6 +128,7 @@ Partial Module Module1
                 Loop
             End Using
         Catch ex As Exception
+            c = 1
             ' The fallback always reads the Database copy, whatever LocalPathActive says. If it
             ' fails too, the exception is not caught here and reaches the caller.
             Using reader As StreamReader = New StreamReader("Database" & "\" & Mid(ActiveTab, 1, 4) & "/" & ActiveTab & ".set")
