@@ -164,13 +164,20 @@ Partial Module Module1
 
     ''' <summary>
     ''' Both sides are upper-cased, so matching ignores case. Because this is a Like pattern, the
-    ''' characters ? # [ in the search text act as wildcards.
+    ''' characters ? # [ in the search text act as wildcards; if the text is not a valid pattern,
+    ''' each [ is taken literally.
     ''' </summary>
     Public Sub Find()
         frmSearch.ListBox1.Items.Clear()
         sc = 1
         For I As Integer = 1 To SearchFileQty
             A = UCase(SearchString)
+            Try
+                If A Like "*" & A & "*" Then
+                End If
+            Catch ex As ArgumentException
+                A = Replace(A, "[", "[[]")
+            End Try
             If UCase(SearchRef(I, 2)) Like "*" & A & "*" Or UCase(SearchRef(I, 3)) Like "*" & A & "*" Or UCase(SearchRef(I, 4)) Like "*" & A & "*" Or UCase(SearchRef(I, 5)) Like "*" & A & "*" = True Then
                 frmSearch.ListBox1.Items.Add(SearchRef(I, 2))
                 ' The list box index and SearchTab stay aligned: list box item k (0-based) has its

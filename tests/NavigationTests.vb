@@ -69,7 +69,7 @@ Public Class NavigationTests
         Run(Sub() Forms.frmSearch.ListBox1.SelectedItem = "Threaded 90 Deg Street Elbow")
         Assert.Equal("Ftsc5", ActiveTab)
         Assert.Contains(" NB Threaded 90 Deg Street Elbow ", [Get](Function() Forms.frmCyvibex.Label1.Text))
-        For Each nothingFound In {"zzqq", ""}
+        For Each nothingFound In {"zzqq", "[", ""}
             Run(Sub() Forms.frmSearch.TextBox1.Text = nothingFound)
             Assert.Equal(0, [Get](Function() Forms.frmSearch.ListBox1.Items.Count))
         Next
