@@ -245,7 +245,7 @@ Partial Public Class frmCyvibex
     Private Sub Btn3_Click(ByVal sender As System.Object, ByVal e As System.EventArgs)
         ' StartsWith throws if ActiveTab is Nothing, so a tab must already be active before this
         ' button is clicked.
-        If ActiveTab.StartsWith("Fxly") = True And Btn4.ShowDropDownArrow = False And Btn3.ToolTipText = "Ambient Temperature" Then
+        If ActiveTab.StartsWith("Fxly") = True And Btn3.ShowDropDownArrow = False And Btn3.ToolTipText = "Ambient Temperature" Then
             ActiveData = "Ambient Temperature"
             frmDataInput_Fxly.Close()
             frmDataInput_Fxly.Show()
@@ -278,8 +278,8 @@ Partial Public Class frmCyvibex
         End If
         If ActiveTab.StartsWith("Fxly") = True And Btn4.ShowDropDownArrow = False And Btn4.ToolTipText = "Design Temperature" Then
             ActiveData = "Design Temperature"
-            frmDataInput_Pwal.Close()
-            frmDataInput_Pwal.Show()
+            frmDataInput_Fxly.Close()
+            frmDataInput_Fxly.Show()
         End If
         If ActiveTab.StartsWith("Pwal") = True And Btn4.ShowDropDownArrow = False And Btn4.ToolTipText = "Design Temperature" Then
             ActiveData = "Design Temperature"
