@@ -552,7 +552,7 @@ Partial Public Class frmCyvibex
 
     Private Sub Btn3_Click_1(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Btn3.Click
         'DATA ENTRY FROM BUTTONS 3
-        If ActiveTab.StartsWith("Fxly") And Btn4.ShowDropDownArrow = False And Btn3.ToolTipText = "Ambient Temperature" Then ActiveData = "Ambient Temperature" : frmDataInput_Fxly.Close() : frmDataInput_Fxly.Show()
+        If ActiveTab.StartsWith("Fxly") And Btn3.ShowDropDownArrow = False And Btn3.ToolTipText = "Ambient Temperature" Then ActiveData = "Ambient Temperature" : frmDataInput_Fxly.Close() : frmDataInput_Fxly.Show()
         ' Pressure entry belongs to the Pwal dialog. Closing first gives a new instance that picks
         ' up the new ActiveData.
         If Btn3.ShowDropDownArrow = False And Btn3.ToolTipText = "Design Pressure" Then ActiveData = "Design Pressure" : frmDataInput_Pwal.Close() : frmDataInput_Pwal.Show()
