@@ -10,7 +10,7 @@ Partial Module Module1
         ' Flange weight is rounded to the nearest 5 in the display unit. For example, 123 kg x
         ' 2.20462 = 271.2 lb, and /5 = 54.2 rounds to 54, giving 270. Math.Round rounds halves to
         ' even by default, so 52.5 gives 52 (260), not 265.
-        TempString = Math.Round((ActiveDba(1, MainSize, 29) * WeightFactor) / 5) * 5
+        TempString = Math.Round((Val(ActiveDba(1, MainSize, 29)) * WeightFactor) / 5) * 5
         FormatDim()
         frmCyvibex.Label2.Text = "Flange Wt = " & TempString & " " & WeightSign
         ' The hole count is read from column 20 and written to column 60, and the diameter from 25
@@ -47,7 +47,7 @@ Partial Module Module1
     Public Sub Flap1_Headers()
         frmCyvibex.Label1.Text = ActiveDba(1, MainSize, ListCol) & ListUnitsSign & " NB " & Title & " " & ASMEClass & " " & Face 'Line 1
         ' Weight is scaled by WeightFactor but not rounded to 5, unlike Flaa2_Headers.
-        TempString = ActiveDba(1, MainSize, 16) * WeightFactor 'Line 2 not rounded for threaded or slip on flgs
+        TempString = Val(ActiveDba(1, MainSize, 16)) * WeightFactor 'Line 2 not rounded for threaded or slip on flgs
         FormatDim()
         frmCyvibex.Label2.Text = "Flange Wt = " & TempString & " " & WeightSign
         ' Column 21 is passed unscaled; FormatDim does any unit conversion of the bolt weight.
@@ -74,7 +74,7 @@ Partial Module Module1
     ''' </summary>
     Public Sub Flap2_Headers()
         frmCyvibex.Label1.Text = ActiveDba(1, MainSize, ListCol) & ListUnitsSign & " NB " & Title & " " & ASMEClass & " " & Face 'Line 1
-        TempString = ActiveDba(1, MainSize, 16) * WeightFactor 'Line 2 not rounded for threaded or slip on flgs
+        TempString = Val(ActiveDba(1, MainSize, 16)) * WeightFactor 'Line 2 not rounded for threaded or slip on flgs
         FormatDim()
         frmCyvibex.Label2.Text = "Flange Wt = " & TempString & " " & WeightSign
         TempString = ActiveDba(1, MainSize, 21)
