@@ -12,7 +12,7 @@ Partial Module Module1
         TabbQty = 13        ' Sensor Face Diameter                            
         MinMainSize = 5      ' Sensor Face 
         LowerLimit = 5
-        HigherLimit = MainSize = 1     ' Sensor Face             
+        HigherLimit = MainSize     ' Sensor Face             
         If Units = "Imperial" Then
             ' Chr(34) is the double quote used as the inch mark.
             Inchsign = Chr(34)
@@ -107,7 +107,7 @@ Partial Module Module1
         TabbQty = 13        ' Sensor Face Diameter                            
         MinMainSize = 5      ' Sensor Face 
         LowerLimit = 5
-        HigherLimit = MainSize = 1     ' Sensor Face             
+        HigherLimit = MainSize     ' Sensor Face             
         If Units = "Imperial" Then
             Inchsign = Chr(34)
             WeightFactor = 2.20462
