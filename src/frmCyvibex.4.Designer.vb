@@ -1,4 +1,0 @@
-Partial Class frmCyvibex
-    Inherits System.Windows.Forms.Form
-
-End Class
