@@ -108,7 +108,7 @@ Partial Public Class frmCyvibex
         ' tab during startup.
         StartUp = "No"
     End Sub
-    Private Sub frmCyvibex_Point(ByVal sender As Object, ByVal e As System.Windows.Forms.PaintEventArgs) Handles Me.Paint
+    Private Sub frmCyvibex_Paint(ByVal sender As Object, ByVal e As System.Windows.Forms.PaintEventArgs) Handles Me.Paint
         ' The b1 image is drawn unscaled at the top-left corner on every paint.
         e.Graphics.DrawImage(b1, 0, 0)
     End Sub
