@@ -10,20 +10,20 @@ Partial Module Module1
             Dim n
 
             While strm.Peek() > -1
-                something = strm.ReadLine()
-                something2 = something.Split(",")
+                FileLine = strm.ReadLine()
+                FileFields = FileLine.Split(",")
 
                 If c = 1 Then
                     ' The first cell of the first line sets how many fields are copied from every
                     ' line. Each line needs at least that many comma-separated fields, or indexing
-                    ' something2 throws.
-                    ColCount = something2(0)
+                    ' FileFields throws.
+                    ColCount = FileFields(0)
                 End If
 
                 For n = 0 To ColCount - 1
                     ' ActiveDba is indexed as (table, row, column), with rows and columns starting
                     ' at 1. It must already be sized for the row and column counts of the file.
-                    ActiveDba(1, c, (n + 1)) = something2((n))
+                    ActiveDba(1, c, (n + 1)) = FileFields((n))
                 Next n
                 c = c + 1
             End While
@@ -102,16 +102,16 @@ Partial Module Module1
         Using (strm)
             Dim n
             While strm.Peek() > -1
-                something = strm.ReadLine()
-                something2 = something.Split(",")
+                FileLine = strm.ReadLine()
+                FileFields = FileLine.Split(",")
                 If c = 1 Then
-                    ColCount = something2(0)
+                    ColCount = FileFields(0)
                 End If
 
                 For n = 0 To ColCount - 1
                     ' A is overwritten for every field, so after loading it holds the last field
                     ' of the last line.
-                    ActiveDba(2, c, (n + 1)) = something2((n))
+                    ActiveDba(2, c, (n + 1)) = FileFields((n))
                     A = ActiveDba(2, c, (n + 1))
                 Next n
                 c = c + 1
@@ -165,14 +165,14 @@ Partial Module Module1
         Using (strm)
             Dim n
             While strm.Peek() > -1
-                something = strm.ReadLine()
-                something2 = something.Split(",")
+                FileLine = strm.ReadLine()
+                FileFields = FileLine.Split(",")
                 If c = 1 Then
-                    ColCount = something2(0)
+                    ColCount = FileFields(0)
                 End If
 
                 For n = 0 To ColCount - 1
-                    ActiveDba(3, c, (n + 1)) = something2((n))
+                    ActiveDba(3, c, (n + 1)) = FileFields((n))
                 Next n
                 c = c + 1
             End While
@@ -222,14 +222,14 @@ Partial Module Module1
         Using (strm)
             Dim n
             While strm.Peek() > -1
-                something = strm.ReadLine()
-                something2 = something.Split(",")
+                FileLine = strm.ReadLine()
+                FileFields = FileLine.Split(",")
                 If c = 1 Then
-                    ColCount = something2(0)
+                    ColCount = FileFields(0)
                 End If
 
                 For n = 0 To ColCount - 1
-                    ActiveDba(4, c, (n + 1)) = something2((n))
+                    ActiveDba(4, c, (n + 1)) = FileFields((n))
                 Next n
                 c = c + 1
             End While

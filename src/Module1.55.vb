@@ -40,17 +40,17 @@ Partial Module Module1
 
             Do While objReader.Peek() > -1
 
-                something = objReader.ReadLine() 'Read From File
+                FileLine = objReader.ReadLine() 'Read From File
 
                 If Any_x = 1 Then
                     ' Because c advances on every line, sector names land at odd indices 1, 3, 5
                     ' and their database counts at the even index after each.
-                    Sector(c) = something
+                    Sector(c) = FileLine
                 End If
                 If Any_x = 2 Then
                     ' The line text is converted to Integer implicitly, so a non-numeric count
                     ' line raises an error.
-                    DbaseQty(c) = something
+                    DbaseQty(c) = FileLine
                 End If
                 c = c + 1
                 Any_x = Any_x + 1

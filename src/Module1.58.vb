@@ -275,14 +275,14 @@ Partial Module Module1
             'Dauguma skaiciukateliu sudarancios conversion listus nueina i array. Tik 6 didziausius size userformas tiesiog tvarko automatiskai.
             Do While MyReader.Peek() > -1
 
-                something = MyReader.ReadLine() 'Ieskom naujos eilutes simobolio ir nutrauksim.
+                FileLine = MyReader.ReadLine() 'Ieskom naujos eilutes simobolio ir nutrauksim.
 
-                something2 = something.Split(",") ' Atskiriam pagal kableli.
+                FileFields = FileLine.Split(",") ' Atskiriam pagal kableli.
                 For b = 0 To 1
 
                     ' Only the first two fields are kept. A line with fewer than two
                     ' comma-separated fields throws here, and quoted commas are not handled.
-                    ConterterValue(c, b + 1) = something2(b)
+                    ConterterValue(c, b + 1) = FileFields(b)
 
                 Next
                 c = c + 1
@@ -314,12 +314,12 @@ Partial Module Module1
             'Dauguma skaiciukateliu sudarancios conversion listus nueina i array. Tik 6 didziausius size userformas tiesiog tvarko automatiskai.
             Do While MyReader.Peek() > -1
 
-                something = MyReader.ReadLine() 'Ieskom naujos eilutes simobolio ir nutrauksim.
+                FileLine = MyReader.ReadLine() 'Ieskom naujos eilutes simobolio ir nutrauksim.
 
-                something2 = something.Split(",") ' Atskiriam pagal kableli.
+                FileFields = FileLine.Split(",") ' Atskiriam pagal kableli.
                 For b = 0 To 1
 
-                    ConterterValue(c, b + 1) = something2(b)
+                    ConterterValue(c, b + 1) = FileFields(b)
 
                 Next
                 c = c + 1

@@ -177,13 +177,13 @@ Partial Module Module1
 		' There is one chart file per material name. Only the first two columns are stored.
 		Using Reader As New System.IO.StreamReader("Database\Pwal\" & Material & ".csv")
 			Do While Reader.Peek() > -1
-				something = Reader.ReadLine()
-				something2 = something.Split(",")
+				FileLine = Reader.ReadLine()
+				FileFields = FileLine.Split(",")
 				Dim C1 As Object
 				ColCount = 2
 				For C1 = 0 To ColCount - 1
-					A = something2(C1)
-					TempPress(c, C1 + 1) = something2(C1)
+					A = FileFields(C1)
+					TempPress(c, C1 + 1) = FileFields(C1)
 				Next C1
 				c = c + 1
 			Loop
@@ -259,13 +259,13 @@ FoundIt:
         ' throws.
         Using Reader As New System.IO.StreamReader("Database\Pipe\PIPE_Imperial_" & iSch(xxc) & ".csv")
             Do While Reader.Peek() > -1
-                something = Reader.ReadLine()
-                something2 = something.Split(",")
+                FileLine = Reader.ReadLine()
+                FileFields = FileLine.Split(",")
                 Dim C1 As Object
                 ColCount = 13
                 For C1 = 0 To ColCount - 1
-                    A = something2(C1)
-                    PwallCyviBex(c, C1 + 1) = something2(C1)
+                    A = FileFields(C1)
+                    PwallCyviBex(c, C1 + 1) = FileFields(C1)
 
                 Next
                 c = c + 1

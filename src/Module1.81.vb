@@ -145,14 +145,14 @@ Partial Module Module1
         c = 1
         Using reader As StreamReader = New StreamReader("Database\Gensets\" + "SearchFile.csv")
             Do While reader.Peek() > -1
-                something = reader.ReadLine()
+                FileLine = reader.ReadLine()
                 ' The split is a plain comma split, so quoted commas also break fields. A line
                 ' with fewer than six fields throws when it is indexed.
-                something2 = something.Split(",")
+                FileFields = FileLine.Split(",")
                 ColCount = 6
                 For I As Object = 0 To ColCount - 1
-                    A = something2(I)
-                    SearchRef(c, I + 1) = something2(I)
+                    A = FileFields(I)
+                    SearchRef(c, I + 1) = FileFields(I)
                 Next I
                 c = c + 1
             Loop
@@ -228,9 +228,9 @@ Partial Module Module1
         Try
             Using reader As StreamReader = New StreamReader(AnyPath)
                 Do While reader.Peek() > -1
-                    something = reader.ReadLine()
+                    FileLine = reader.ReadLine()
                     ' TabListTab must be sized for every line in the file, starting at index 1.
-                    TabListTab(c) = something
+                    TabListTab(c) = FileLine
                     c = c + 1
                 Loop
             End Using
@@ -238,8 +238,8 @@ Partial Module Module1
         Catch
             Using reader As StreamReader = New StreamReader("Database\Gensets\" & "TabList.set")
                 Do While reader.Peek() > -1
-                    something = reader.ReadLine()
-                    TabListTab(c) = something
+                    FileLine = reader.ReadLine()
+                    TabListTab(c) = FileLine
                     c = c + 1
                 Loop
             End Using

@@ -298,8 +298,8 @@ Partial Module Module1
     ''' alone take about 48 MB in a 64-bit process.
     ''' </summary>
     Public ActiveDba(5, 1000, 1000) As String
-    Public something As String
-    Public something2() As String
+    Public FileLine As String
+    Public FileFields() As String
     ''' <summary>
     ''' A and S are String and c is Object. A is the scratch line buffer for every file read here,
     ''' and CheckUsername compares whatever A holds after LoadUserName, so no other file read may
