@@ -102,9 +102,9 @@ Partial Module Module1
         ChkType = "U_F_C_Z"
         frmCyvibex.Btn2_6.Enabled = False
         ' The string "False" is converted to the Boolean False when stored.
-        ASMEClassEnabled(6) = "False"
+        ASMEClassEnabled(6) = False
         frmCyvibex.Btn2_7.Enabled = False
-        ASMEClassEnabled(7) = "False"
+        ASMEClassEnabled(7) = False
         ' For 150# the second face-type button is disabled, so the user can't pick that face for
         ' this class.
         If ASMEClass = "150#" Then
@@ -147,9 +147,9 @@ Partial Module Module1
         DesigBtns()
         ChkType = "U_F_C_Z"
         frmCyvibex.Btn2_6.Enabled = False
-        ASMEClassEnabled(6) = "False"
+        ASMEClassEnabled(6) = False
         frmCyvibex.Btn2_7.Enabled = False
-        ASMEClassEnabled(7) = "False"
+        ASMEClassEnabled(7) = False
         If ASMEClass = "150#" Then
             frmCyvibex.Btn3_2.Enabled = False
         End If
@@ -189,9 +189,9 @@ Partial Module Module1
         DesigBtns()
         ChkType = "U_C_Z"
         frmCyvibex.Btn2_6.Enabled = False
-        ASMEClassEnabled(6) = "False"
+        ASMEClassEnabled(6) = False
         frmCyvibex.Btn2_7.Enabled = False
-        ASMEClassEnabled(7) = "False"
+        ASMEClassEnabled(7) = False
         If ActiveDba(1, MainSize, Sensor1) = "" Or ActiveDba(1, MainSize, Sensor1) = "N/A" Then
             ErrorMessageSizeClassFaceType()
         Else
@@ -228,9 +228,9 @@ Partial Module Module1
         DesigBtns()
         ChkType = "U_C_Z"
         frmCyvibex.Btn2_6.Enabled = False
-        ASMEClassEnabled(6) = "False"
+        ASMEClassEnabled(6) = False
         frmCyvibex.Btn2_7.Enabled = False
-        ASMEClassEnabled(7) = "False"
+        ASMEClassEnabled(7) = False
         If ActiveDba(1, MainSize, Sensor1) = "" Or ActiveDba(1, MainSize, Sensor1) = "N/A" Then
             ErrorMessageSizeClassFaceType()
         Else
@@ -272,9 +272,9 @@ Partial Module Module1
         DesigBtns()
         ChkType = "U_F_C_Z"
         frmCyvibex.Btn2_1.Enabled = False
-        ASMEClassEnabled(1) = "False"
+        ASMEClassEnabled(1) = False
         frmCyvibex.Btn2_3.Enabled = False
-        ASMEClassEnabled(3) = "False"
+        ASMEClassEnabled(3) = False
         ' At 300# the face-type button and its status label are hidden. SubTab drops the "a"
         ' suffix and becomes "Orif1".
         If ASMEClass = "300#" Then
@@ -319,18 +319,18 @@ Partial Module Module1
         DesigBtns()
         ChkType = "U_C_Z"
         frmCyvibex.Btn2_1.Enabled = False
-        ASMEClassEnabled(1) = "False"
+        ASMEClassEnabled(1) = False
         frmCyvibex.Btn2_3.Enabled = False
-        ASMEClassEnabled(3) = "False"
+        ASMEClassEnabled(3) = False
         ' Orif2 leaves only classes 2 and 8 and above enabled, of those it touches.
         frmCyvibex.Btn2_4.Enabled = False
-        ASMEClassEnabled(4) = "False"
+        ASMEClassEnabled(4) = False
         frmCyvibex.Btn2_5.Enabled = False
-        ASMEClassEnabled(5) = "False"
+        ASMEClassEnabled(5) = False
         frmCyvibex.Btn2_6.Enabled = False
-        ASMEClassEnabled(6) = "False"
+        ASMEClassEnabled(6) = False
         frmCyvibex.Btn2_7.Enabled = False
-        ASMEClassEnabled(7) = "False"
+        ASMEClassEnabled(7) = False
         If ActiveDba(1, MainSize, Sensor1) = "" Or ActiveDba(1, MainSize, Sensor1) = "N/A" Then
             ErrorMessageSizeClass()
         Else
@@ -368,17 +368,17 @@ Partial Module Module1
         ChkType = "U_C_Z"
         ' The button states here are set on the form and in ASMEClassEnabled together.
         frmCyvibex.Btn2_1.Enabled = False
-        ASMEClassEnabled(1) = "False"
+        ASMEClassEnabled(1) = False
         frmCyvibex.Btn2_3.Enabled = False
-        ASMEClassEnabled(3) = "False"
+        ASMEClassEnabled(3) = False
         frmCyvibex.Btn2_4.Enabled = False
-        ASMEClassEnabled(4) = "False"
+        ASMEClassEnabled(4) = False
         frmCyvibex.Btn2_5.Enabled = False
-        ASMEClassEnabled(5) = "False"
+        ASMEClassEnabled(5) = False
         frmCyvibex.Btn2_6.Enabled = False
-        ASMEClassEnabled(6) = "False"
+        ASMEClassEnabled(6) = False
         frmCyvibex.Btn2_7.Enabled = False
-        ASMEClassEnabled(7) = "False"
+        ASMEClassEnabled(7) = False
         If ActiveDba(1, MainSize, Sensor1) = "" Or ActiveDba(1, MainSize, Sensor1) = "N/A" Then
             ErrorMessageSizeClass()
         Else
