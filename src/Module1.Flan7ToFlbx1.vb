@@ -101,7 +101,6 @@ Partial Module Module1
         DesigBtns()
         ChkType = "U_F_C_Z"
         frmCyvibex.Btn2_6.Enabled = False
-        ' The string "False" is converted to the Boolean False when stored.
         ASMEClassEnabled(6) = False
         frmCyvibex.Btn2_7.Enabled = False
         ASMEClassEnabled(7) = False

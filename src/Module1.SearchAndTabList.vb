@@ -170,14 +170,14 @@ Partial Module Module1
     Public Sub Find()
         frmSearch.ListBox1.Items.Clear()
         sc = 1
+        A = UCase(SearchString)
+        Try
+            If A Like "*" & A & "*" Then
+            End If
+        Catch ex As ArgumentException
+            A = Replace(A, "[", "[[]")
+        End Try
         For I As Integer = 1 To SearchFileQty
-            A = UCase(SearchString)
-            Try
-                If A Like "*" & A & "*" Then
-                End If
-            Catch ex As ArgumentException
-                A = Replace(A, "[", "[[]")
-            End Try
             If UCase(SearchRef(I, 2)) Like "*" & A & "*" Or UCase(SearchRef(I, 3)) Like "*" & A & "*" Or UCase(SearchRef(I, 4)) Like "*" & A & "*" Or UCase(SearchRef(I, 5)) Like "*" & A & "*" = True Then
                 frmSearch.ListBox1.Items.Add(SearchRef(I, 2))
                 ' The list box index and SearchTab stay aligned: list box item k (0-based) has its
